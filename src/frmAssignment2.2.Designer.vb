@@ -1,0 +1,50 @@
+Partial Class frmAssignment2
+   Inherits System.Windows.Forms.Form
+
+   Friend WithEvents tbCh35 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh33 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh32 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh31 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh30 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh29 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh28 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh27 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh26 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh25 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh24 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh23 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh22 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh21 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh20 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh19 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh18 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh17 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh16 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh15 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh14 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh13 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh12 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh11 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh10 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh9 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh8 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh6 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh5 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh4 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh3 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh2 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh1 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh0 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh7 As System.Windows.Forms.TextBox
+   Friend WithEvents tbCh34 As System.Windows.Forms.TextBox
+   Friend WithEvents btnReset2 As System.Windows.Forms.Button
+   Friend WithEvents btnOK As System.Windows.Forms.Button
+   Friend WithEvents btnCancel As System.Windows.Forms.Button
+   Friend WithEvents cbS0 As System.Windows.Forms.CheckBox
+   Friend WithEvents LabelSpecial As System.Windows.Forms.Label
+   Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+   Friend WithEvents btnCh0 As System.Windows.Forms.Button
+   Friend WithEvents cboCh0 As System.Windows.Forms.ComboBox
+   Friend WithEvents cbS1 As System.Windows.Forms.CheckBox
+   Friend WithEvents cbS2 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmAssignment2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbS3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS6 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS7 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS8 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS9 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS10 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS11 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS12 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS13 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS14 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS15 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS16 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS17 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS18 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS19 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS20 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS21 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS22 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS23 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS24 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS25 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS26 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS27 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS28 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS29 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS30 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS31 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS32 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS33 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS34 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbS35 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnCh1 As System.Windows.Forms.Button
+    Friend WithEvents btnCh2 As System.Windows.Forms.Button
+    Friend WithEvents btnCh3 As System.Windows.Forms.Button
+    Friend WithEvents btnCh4 As System.Windows.Forms.Button
+    Friend WithEvents btnCh5 As System.Windows.Forms.Button
+    Friend WithEvents btnCh6 As System.Windows.Forms.Button
+    Friend WithEvents btnCh7 As System.Windows.Forms.Button
+    Friend WithEvents btnCh8 As System.Windows.Forms.Button
+    Friend WithEvents btnCh9 As System.Windows.Forms.Button
+    Friend WithEvents btnCh10 As System.Windows.Forms.Button
+    Friend WithEvents btnCh11 As System.Windows.Forms.Button
+    Friend WithEvents btnCh12 As System.Windows.Forms.Button
+    Friend WithEvents btnCh13 As System.Windows.Forms.Button
+    Friend WithEvents btnCh14 As System.Windows.Forms.Button
+    Friend WithEvents btnCh15 As System.Windows.Forms.Button
+End Class

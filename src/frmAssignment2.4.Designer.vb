@@ -1,0 +1,51 @@
+Partial Public Class frmAssignment2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnCh16 As System.Windows.Forms.Button
+    Friend WithEvents btnCh17 As System.Windows.Forms.Button
+    Friend WithEvents btnCh18 As System.Windows.Forms.Button
+    Friend WithEvents btnCh19 As System.Windows.Forms.Button
+    Friend WithEvents btnCh20 As System.Windows.Forms.Button
+    Friend WithEvents btnCh21 As System.Windows.Forms.Button
+    Friend WithEvents btnCh22 As System.Windows.Forms.Button
+    Friend WithEvents btnCh23 As System.Windows.Forms.Button
+    Friend WithEvents btnCh24 As System.Windows.Forms.Button
+    Friend WithEvents btnCh25 As System.Windows.Forms.Button
+    Friend WithEvents btnCh26 As System.Windows.Forms.Button
+    Friend WithEvents btnCh27 As System.Windows.Forms.Button
+    Friend WithEvents btnCh28 As System.Windows.Forms.Button
+    Friend WithEvents btnCh29 As System.Windows.Forms.Button
+    Friend WithEvents btnCh30 As System.Windows.Forms.Button
+    Friend WithEvents btnCh31 As System.Windows.Forms.Button
+    Friend WithEvents btnCh32 As System.Windows.Forms.Button
+    Friend WithEvents btnCh33 As System.Windows.Forms.Button
+    Friend WithEvents btnCh34 As System.Windows.Forms.Button
+    Friend WithEvents btnCh35 As System.Windows.Forms.Button
+    Friend WithEvents cboCh24 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh23 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh22 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh21 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh20 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh19 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh18 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh17 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh16 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh15 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh14 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh13 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh12 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh10 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh9 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh7 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh35 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh34 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh33 As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmAssignment2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboCh32 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh31 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh30 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh29 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh28 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh27 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh26 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCh25 As System.Windows.Forms.ComboBox
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NeuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LöschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cbConn2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn0 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn6 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn8 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn7 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn16 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn9 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn10 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn11 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn12 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn13 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn14 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn15 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn20 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn17 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn18 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn23 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn19 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn21 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn22 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn24 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn25 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn26 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn34 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn27 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn28 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn29 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn30 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbConn31 As System.Windows.Forms.CheckBox
+End Class

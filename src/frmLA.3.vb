@@ -1,0 +1,4 @@
+Partial Public Class frmLA
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class frmLA
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tsbModeSingle As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbStart As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbTriggerIgnore As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbModeStop As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbZoomMinus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbZoomPlus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbZoomMin As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbZoomMax As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsbTime As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsbPreTrigger As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbTriggDiff As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents txtTriggDiff As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents txtTriggDiffFreq As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents txtZoom As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPlatzhalter As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsbZoomF As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Panel0 As System.Windows.Forms.Panel
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents HScrollBar1 As System.Windows.Forms.HScrollBar
+    Friend WithEvents labHTrigger As System.Windows.Forms.Label
+    Friend WithEvents labC1 As System.Windows.Forms.Label
+    Friend WithEvents labData As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents labTrigger As System.Windows.Forms.Label
+    Friend WithEvents labTrigger2 As System.Windows.Forms.Label
+    Friend WithEvents labTrigger1 As System.Windows.Forms.Label
+    Friend WithEvents pbView As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents labLTrigger As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pbTR2_35 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbTR1_35 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbTR2_3 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbTR1_3 As System.Windows.Forms.PictureBox
+    Friend WithEvents tbC1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbC2_2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbC1_1 As System.Windows.Forms.TextBox
+    Friend WithEvents tbC2_1 As System.Windows.Forms.TextBox
+    Friend WithEvents tbCh_1 As System.Windows.Forms.TextBox
+    Friend WithEvents pbTR2_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbTR1_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents tbCh_0 As System.Windows.Forms.TextBox
+    Friend WithEvents pbTR1_0 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbTR2_0 As System.Windows.Forms.PictureBox
+    Friend WithEvents tbC1_0 As System.Windows.Forms.TextBox
+    Friend WithEvents tbC2_0 As System.Windows.Forms.TextBox
+    Friend WithEvents pbTR1_2 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbTR2_2 As System.Windows.Forms.PictureBox
+
+End Class
