@@ -8,6 +8,7 @@ Imports System.Runtime.InteropServices
 
 
 Public Class Interpreter
+    Friend Const ErrBase As Integer = 0     'Basis der Interpreter-Fehlercodes
     '------------------  IP ---------------'
     Friend interprNo As Integer
     ''' <summary>
@@ -41,6 +42,37 @@ Public Class Interpreter
                 Return result
             End If
             OutputDebugString("|PC| Interpreter | setInterpreterNames | result=" & result.ToString)
+        Catch ex As Exception
+            result = ErrBase + 231
+            MsgBox("Fehler: " & Reference & ex.GetType.Name & " / " & ex.Message)
+        End Try
+        Return result
+    End Function
+
+
+    Friend Function setInterpreterConfiguration(ByVal chNo As UInteger) As Int32
+        Dim result As Int32 = ErrBase
+        Dim Reference As String
+        Reference = "clsInterpreter: setInterpreterConfiguration"
+        If chNo > noOfChannelsDefault Then
+            Return result
+        End If
+        Try
+            Dim auswahl As UInt32
+            Dim iArr As interprDescription = interprArr(selInterpreter(chNo).selNo - 1)
+            For j As Integer = 0 To iArr.cntPar - 1
+                If iArr.par(j).type = 4 Then
+                    auswahl = checkLong(selInterpreter(chNo).selFreitext(j))
+                Else
+                    auswahl = selInterpreter(chNo).selTextNo(j)
+                End If
+                result = LAexpdll.LA_EXP_setConfiguration(chNo, j + 1, selInterpreter(chNo).selChannelNo(j), auswahl)
+                If result Then
+                    ErrHandler(result, Reference, False, "")
+                    Return result
+                End If
+            Next
+            OutputDebugString("|PC| Interpreter | setInterpreterConfiguration | result=" & result.ToString)
         Catch ex As Exception
             result = ErrBase + 231
             MsgBox("Fehler: " & Reference & ex.GetType.Name & " / " & ex.Message)

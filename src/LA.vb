@@ -16,6 +16,8 @@ Public Class LA
     ''' </summary>
     Friend Shared logiData() As vektor = {}
     Friend Shared anzLogiData As UInt32 = 0
+    Friend Shared datArr() As Char                 ' Bildschirmdaten von getScreenData
+    Friend Shared refreshForm As Boolean
     ''' <summary>
     ''' Filled by the interpreter in refreshData. anzIpInfo is reset to 0 before each fill.
     ''' </summary>

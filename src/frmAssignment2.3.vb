@@ -10,6 +10,7 @@ Partial Public Class frmAssignment2
     Inherits System.Windows.Forms.Form
 
 #Region "Attribute"
+    Private kleinerLogi As Boolean     ' kleiner Logi mit 18 Kanälen
 
 #End Region  ' Attribute
     Private Sub frmAssignment2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -8,12 +8,6 @@ Partial Public Class frmLA
 
     'Declarations
 
-    ''' <summary>
-    ''' Shared across all instances and also used as the lock object for configuration and channel
-    ''' data.
-    ''' </summary>
-    Friend Shared Property myLA() As LA
-
     Private Sub miNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miNew.Click
 
         Dim myConfFile As String                        ' Configuration file

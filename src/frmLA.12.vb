@@ -156,10 +156,6 @@ Partial Public Class frmLA
     End Sub
 
 #Region " Shared Objects for Commonly Used Classes "
-    ''' <summary>
-    ''' Shared across the application; it is Nothing until assigned, which the handlers below check.
-    ''' </summary>
-    Friend Shared Property myLA() As LA   ' Shared Objects for Commonly Used Classes
 #End Region ' Shared Objects for Commonly Used Classes 
 #End Region ' Constructors 
 

@@ -59,14 +59,14 @@ Partial Module ModLA
             oSheet = oWb.ActiveSheet
 
             'Add table headers going cell by cell
-            Dim myColumn As DataColumn
-            Dim myRow As DataRow
+            Dim myColumn As DataGridViewColumn
+            Dim myRow As DataGridViewRow
             Dim iCol As Integer
             Dim iRow As Integer
 
             For Each myColumn In frmLA.dgvChannels.Columns
                 iCol = iCol + 1
-                myExcel.Cells(1, iCol) = myColumn.ColumnName
+                myExcel.Cells(1, iCol) = myColumn.HeaderText
             Next
 
             'Table body
@@ -78,7 +78,7 @@ Partial Module ModLA
                     iCol = iCol + 1
                     ' Row 1 holds the headers, so data row n goes to sheet row n + 1. Excel cells
                     ' are 1-based, which is why iCol is incremented before each write.
-                    myExcel.Cells(iRow + 1, iCol) = myRow(myColumn.ColumnName)
+                    myExcel.Cells(iRow + 1, iCol) = myRow.Cells(myColumn.Index).Value
                 Next
             Next
 

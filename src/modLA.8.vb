@@ -10,21 +10,12 @@ Module ModLA
     ''' run over indexes 0 to 255.
     ''' </summary>
     Friend Const maxDev As Integer = 20
-    Friend maxChannelsDefault As Integer
-    Friend noOfChannelsDefault As Integer
-    Friend channelList() As String
     Friend maxChannels As Integer
     Friend noOfChannels As Integer
     Friend myLanguage As String
     Friend myColour As String
     Friend myZoom As Single
-    Friend lines() As lineDescription
-    Friend selInterpreter() As selParameter
-    Friend assignment(,) As Boolean
-    Friend interprArr() As interprDescription
     Friend anzInterpreter As Integer
-    Friend cval1() As String
-    Friend cval2() As String
     Friend oldScrollValue As Long
     Friend maxDatLen As Long
     Friend myDatLen As Long
@@ -32,12 +23,7 @@ Module ModLA
     Friend myConfFileName As String
     Friend myTime As Integer
     Friend myConfTime As Integer
-    Friend myPen() As System.Drawing.Pen
-    Friend myLightPen() As System.Drawing.Pen
-    Friend trigger1() As Char
-    Friend trigger2() As Char
     Friend myTriggerIgnore As Boolean
-    Private dsConfig As System.Data.DataSet
     Private dtConfig As System.Data.DataTable
     Private dtTriggArr As System.Data.DataTable
     Private dtLines As System.Data.DataTable
@@ -46,9 +32,6 @@ Module ModLA
     Private dtAssignment As System.Data.DataTable
     Private dtInterprArr As System.Data.DataTable
     Private dtselInterpreter As System.Data.DataTable
-    Friend myColors() As System.Drawing.Color
-    Friend mySpecialPen() As System.Drawing.Pen
-    Friend myAttribs() As Integer
 
     ' Main Entrypoint
     <STAThread()> Public Sub Main()

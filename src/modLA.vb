@@ -77,6 +77,7 @@ Partial Module ModLA
     ''' </summary>
     Friend myConfSC As Double       ' treiberwirksamer LA-eigener Samplingcode (von Konfiguration)
     Friend myConfSCStr As String = ""
+    Friend myScalX As Double = 1
     'Feld mit möglichen Einstellungen für das Vision-Device
     Friend timArr(maxTimes) As times    '=Konfiguration
     ' Device - max 20 devices
@@ -208,12 +209,11 @@ Partial Module ModLA
             Case 100 'if (max >= MAX_CHANNEL+1)
                 errLog = My.Resources.LAStrings.strErr100
             Case 110         'LA_ERR_DATAFILENAME = 110,         //Datafilename wrong!                "mydataFile in SetCom.dll doesn't match dat-File"
-                errLog = My.Resources.LAStrings.strErr111
+                errLog = My.Resources.LAStrings.strErr110
             Case 111         'LA_ERR_DATAFILE_NOT_FOUND,          //Datafilename wrong!                "mydataFile in SetCom.dll doesn't match dat-File"
-                errLog = My.Resources.LAStrings.strErr120
+                errLog = My.Resources.LAStrings.strErr111
             Case 120         'LA_ERR_DATAFILE_INVALID = 120,     //Headereinfo stimmt nicht           "Invalid Data in dataFile!"
                 errLog = My.Resources.LAStrings.strErr120
-                errLog = My.Resources.LAStrings.strErr121
             Case 140         'LA_ERR_FTDI_CYCLEPORT = 140,       //Problem with open()
                 errLog = My.Resources.LAStrings.strErr140
             Case 141         'LA_ERR_FTDI_DATATYPE,              //not our format: our format # 1

@@ -1,0 +1,57 @@
+Imports System.Threading
+
+''' <summary>
+''' Starts the program once as a user does (ModLA.Main on its own UI thread, message loop
+''' included) and runs test code on that thread, where frmLA is the program's own main window.
+''' Message boxes are answered and recorded, so a test can see what the program said.
+''' </summary>
+Friend Module Program
+    Friend Window As frmLA
+    Friend ReadOnly Messages As New List(Of String)
+    Friend Answer As DialogResult = DialogResult.OK
+
+    Private Sub Start()
+        If Window IsNot Nothing Then Exit Sub
+        Dim ui As New Thread(AddressOf ModLA.Main)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        Dim watcher As New Thread(AddressOf AnswerMessages)
+        watcher.IsBackground = True
+        watcher.Start()
+        For i As Integer = 1 To 600
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If TypeOf f Is frmLA AndAlso f.IsHandleCreated Then Window = CType(f, frmLA)
+            Next
+            If Window IsNot Nothing Then Exit For
+            Thread.Sleep(100)
+        Next
+        Assert.NotNull(Window)
+    End Sub
+
+    Private Sub AnswerMessages()
+        Do
+            Thread.Sleep(50)
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If f.GetType.Name = "MessageBoxForm" AndAlso f.IsHandleCreated Then
+                    Dim text As String = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                    SyncLock Messages
+                        Messages.Add(text)
+                    End SyncLock
+                    f.Invoke(Sub() f.DialogResult = Answer)
+                End If
+            Next
+        Loop
+    End Sub
+
+    ''' <summary>Runs code on the program's UI thread and returns its result.</summary>
+    Friend Function Run(Of T)(ByVal code As Func(Of T)) As T
+        Start()
+        Return CType(Window.Invoke(code), T)
+    End Function
+
+    Friend Sub Run(ByVal code As Action)
+        Start()
+        Window.Invoke(code)
+    End Sub
+End Module
