@@ -614,7 +614,6 @@ Public Class LA
                     i = 0
                     Do
                         readData = LAdll.LA_ReadData(buffHandle, cb, myTM)
-                        readData = 0
                         Select Case readData
                             Case 0
                             Case -1
@@ -945,7 +944,6 @@ Public Class LA
         If Not FTDIok Then Exit Function
         Dim i As Integer
         Dim msg As String = "LA:startMeasure"
-        SyncLock Me
 
             If frmProgress.BackgroundWorker1.IsBusy Then
                 ' run_singleMeas_On_Click-Aufruf ignorieren
@@ -958,9 +956,8 @@ Public Class LA
             startMeasure = open()      ' return speichern
             If startMeasure <> 0 Then ErrHandler(startMeasure, msg, False, "")
 
-            ' The loop holds the lock while pumping messages with DoEvents. SyncLock is reentrant
-            ' on the same thread, so stopMeasure called from the UI can still enter and set "A";
-            ' other threads block until the loop ends.
+            ' The loop takes no lock while pumping messages with DoEvents, so the progress worker
+            ' can query the device; stopMeasure called from the UI sets "A" to end it.
             Do ' Endlosschleife bis Abbruch in Backgroundworker
 
                 Application.DoEvents()
@@ -1084,7 +1081,6 @@ Public Class LA
                     End If
                 End If
             Loop Until myMode = "A"
-        End SyncLock
     End Function
 
     Friend Function stopMeasure() As Integer
@@ -1682,7 +1678,7 @@ Public Class LA
             res = 231
             MsgBox("Fehler: " & msg & ex.GetType.Name & " / " & ex.Message)
         End Try
-
+        Return res
     End Function
 
 End Class

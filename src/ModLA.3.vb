@@ -651,8 +651,8 @@ Partial Module ModLA
             dsConfig.WriteXml(fsWriteXml)
             fsWriteXml.Flush()
             fsWriteXml.Close()
-            ' Reached only after both files have been written and closed.
-            status = 0
+            ' Reached only after both files have been written and closed; a failed table keeps its code.
+            If status = -1 Then status = 0
         Catch ex As Exception
             status = 146
             MsgBox("Fehler: " & fName & ex.GetType.Name & " / " & ex.Message)

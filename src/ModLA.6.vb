@@ -16,7 +16,7 @@ Partial Module ModLA
         ' Versions compare as strings, character by character, not numerically.
         If vers < "1.0.090422.1" Then
             retval = 157
-        ElseIf vers >= "1.0.090422.1" And vers < "1.0.090422.1" Then
+        ElseIf vers >= "1.0.090422.1" And vers < "1.0.090513.1" Then
             retval = Open0905131(vers, fnXsd, fnXml, conf, hwi, scrollValue)
         ElseIf vers >= "1.0.090422.1" And vers < "2.0.100712.0" Then
             retval = Open100712(fnXsd, fnXml, conf, hwi, scrollValue)

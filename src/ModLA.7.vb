@@ -148,19 +148,19 @@ Partial Module ModLA
                     conf.trigger_ignore = dr("ignoreTrigger")
                 Else : conf.trigger_ignore = 0
                 End If
-                If Not dr("helper1") Is DBNull.Value Then
+                If Not dr("helper1") Is DBNull.Value AndAlso dr("helper1") >= 0 Then
                     conf.trigger_Helper0 = dr("helper1")
                 Else : conf.trigger_Helper0 = 0
                 End If
-                If Not dr("helper2") Is DBNull.Value Then
+                If Not dr("helper2") Is DBNull.Value AndAlso dr("helper2") >= 0 Then
                     conf.trigger_Helper1 = dr("helper2")
                 Else : conf.trigger_Helper1 = 0
                 End If
-                If Not dr("selection1") Is DBNull.Value Then
+                If Not dr("selection1") Is DBNull.Value AndAlso dr("selection1") >= 0 Then
                     conf.trigger_Selection0 = dr("selection1")
                 Else : conf.trigger_Selection0 = 0
                 End If
-                If Not dr("selection2") Is DBNull.Value Then
+                If Not dr("selection2") Is DBNull.Value AndAlso dr("selection2") >= 0 Then
                     conf.trigger_Selection1 = dr("selection2")
                 Else : conf.trigger_Selection1 = 0
                 End If

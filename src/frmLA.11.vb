@@ -178,7 +178,6 @@ Partial Public Class frmLA
         Dim erg As Integer
         myTriggerIgnore = False
         isSaved = False
-        SyncLock myLA
             If IsNumeric(txtCounter.Text) = True Then
                 LA.myCounter = CInt(txtCounter.Text)
             Else
@@ -193,7 +192,6 @@ Partial Public Class frmLA
                 erg = 831
                 ErrHandler(erg, retError, False, "")
             End If
-        End SyncLock
     End Sub
 
     Private Sub tsbStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -457,9 +455,7 @@ Partial Public Class frmLA
 
     Private Sub tsbZoomMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbZoomMin.Click
         Dim retError As String = "frmLA: tsbZoomMin_Click"
-        ' The Min button sets the largest factor, 128, through zoomMax. The Max button does the
-        ' reverse.
-        zoomMax()
+        zoomMin()
     End Sub
     Private Sub zoomMin()
         Dim retError As String = "frmLA: zoomMin"
@@ -545,8 +541,7 @@ Partial Public Class frmLA
     End Sub
     Private Sub tsbZoomMax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbZoomMax.Click
         Dim retError As String = "frmLA: tsbZoomMax_Click"
-        ' This sets the fit-all factor computed in zoomMin.
-        zoomMin()
+        zoomMax()
     End Sub
 
     Private Sub zoomMax()

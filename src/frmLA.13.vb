@@ -414,7 +414,7 @@ Partial Public Class frmLA
                 ' Fills the gap between the previous run and this begin with "INV" on special
                 ' lines, otherwise with "0".
                 For j = mySample To (myBegin - 1)
-                    If lines(myLineDGV).special Then
+                    If lines(myLineDGV - 1).special Then
                         If j < dgvChannels.Rows.Count - 1 Then
                             dgvChannels.Rows(j).Cells(myLineDGV).Value = "INV"
                         End If
@@ -430,7 +430,7 @@ Partial Public Class frmLA
             End Try
 
             Try
-                myNewLen = myBegin + LA.tMin + myLen
+                myNewLen = myBegin + myLen
                 If myNewLen >= basics.myScreenLen Then myNewLen = basics.myScreenLen - 1
 
                 For j = myBegin To myNewLen

@@ -223,6 +223,7 @@ Partial Public Class frmLA
                     lngStart = lngStart - LA.tMin
                 ElseIf lngStart + len > LA.tMax Then    'nur angegangen
                     lngTime = LA.tMax - lngStart
+                    lngStart = lngStart - LA.tMin
                 End If
 
                 len = lngTime

@@ -452,14 +452,12 @@ Partial Public Class frmLA
         basics.isSaved = False
 
         Dim I As Integer
-        SyncLock myLA
             ' A non-zero result from startMeasure is reported as error 660, whatever its value.
             I = myLA.startMeasure
             If I <> 0 Then
                 I = 660
                 ErrHandler(I, pMe, False, "")
             End If
-        End SyncLock
     End Sub 'miModeStart_Click
 
     Private Sub miModeStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles miModeStop.Click
@@ -512,7 +510,7 @@ Partial Public Class frmLA
 
         Const pMe As String = "frmLA: miZoomMinus_Click"
 
-        zoomPlus()
+        zoomMinus()
 
     End Sub 'miZoomMinus_Click
 
@@ -520,7 +518,7 @@ Partial Public Class frmLA
 
         Const pMe As String = "frmLA: miZoomPlus_Click"
 
-        zoomMinus()
+        zoomPlus()
 
     End Sub 'miZoomPlus_Click
 

@@ -43,14 +43,14 @@ Partial Class frmPrintPreview
         'btnZoomPlus
         '
         resources.ApplyResources(Me.btnZoomPlus, "btnZoomPlus")
-        Me.btnZoomPlus.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnZoomPlus.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnZoomPlus.Name = "btnZoomPlus"
         Me.HelpProvider1.SetShowHelp(Me.btnZoomPlus, CType(resources.GetObject("btnZoomPlus.ShowHelp"), Boolean))
         '
         'btnZoomMinus
         '
         resources.ApplyResources(Me.btnZoomMinus, "btnZoomMinus")
-        Me.btnZoomMinus.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnZoomMinus.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnZoomMinus.Name = "btnZoomMinus"
         Me.HelpProvider1.SetShowHelp(Me.btnZoomMinus, CType(resources.GetObject("btnZoomMinus.ShowHelp"), Boolean))
         '

@@ -708,7 +708,7 @@ Partial Module ModLA
 
             ' The buffer handle is fetched after the load and before interpreterData runs.
             LA.buffHandle = frmLA.myLA.getBufferAddress()
-            retVal = frmLA.myLA.interpreterData()
+            If retVal = 0 Then retVal = frmLA.myLA.interpreterData()
         End If
         loadData = retVal
     End Function
