@@ -88,7 +88,7 @@ Partial Public Class frmAssignment2
                 If lines(line).special Or lines(line).multi Then
                     lines(line).signal = line
                     trigger1(line) = "B"c
-                    trigger1(line) = "B"c
+                    trigger2(line) = "B"c
                 End If
             End If
         Next
@@ -168,17 +168,15 @@ Partial Public Class frmAssignment2
                         selInterpreter(Line).selName = ""
                         selInterpreter(Line).selNo = 0
                         selInterpreter(Line).selIndex = -1
-                        ' Redim without Preserve drops the old parameter and selection data, and
-                        ' resizes each array to 11 slots (0 to 10). The loop below refills only
-                        ' slots 0 to 9. selFreitext is not resized here, so it must already have
-                        ' at least 10 slots.
-                        ReDim interprArr(Line).par(10)
+                        ' Redim without Preserve drops the old selection data, and resizes each
+                        ' array to 11 slots (0 to 10). The loop below refills only slots 0 to 9.
+                        ' selFreitext is not resized here, so it must already have at least 10
+                        ' slots.
                         ReDim selInterpreter(Line).selChannel(10)
                         ReDim selInterpreter(Line).selChannelNo(10)
                         ReDim selInterpreter(Line).selText(10)
                         ReDim selInterpreter(Line).selTextNo(10)
                         For chCount = 0 To 9
-                            ReDim interprArr(Line).par(chCount).selection(10)
                             selInterpreter(Line).selChannel(chCount) = channelList(0)
                             selInterpreter(Line).selChannelNo(chCount) = 0
                             selInterpreter(Line).selText(chCount) = ""
@@ -280,7 +278,7 @@ Partial Public Class frmAssignment2
                             If IsNumeric(suffix) Then i = CInt(suffix)
 
                             Try
-                                If (i <= noOfChannelsDefault And combo.SelectedIndex >= 0) AndAlso Not assignment(line, combo.SelectedIndex) Then configChanged = True
+                                If (i <= noOfChannelsDefault And combo.SelectedIndex >= 0) AndAlso Not assignment(i, combo.SelectedIndex) Then configChanged = True
                             Catch ex As Exception
                                 MsgBox(myName & ": " & ex.GetType.Name & " / " & ex.Message & "(0)")
                             End Try
@@ -309,6 +307,8 @@ Partial Public Class frmAssignment2
                     e.Cancel = True
             End Select
         End If
+        ' The next opening of the dialog checks its edits again.
+        If Not e.Cancel Then configSaved = False : configChanged = False
     End Sub
     Private Sub initHelp()
         Dim v As Control

@@ -19,7 +19,7 @@ Public Class frmConfigCh
 
         'controlarray:CONFIGCH: loop through all controls and check if they comply
         If interprSaved = False And interprChanged = False Then
-            If selInterpreter(currentChannel).selNo <> currentInterprIndex Then
+            If selInterpreter(currentChannel).selNo <> currentInterprIndex + 1 Then
                 interprChanged = True
             End If
             If selInterpreter(currentChannel).selName <> ModLA.interprArr(currentInterprIndex).name Then
@@ -78,6 +78,9 @@ Public Class frmConfigCh
                 End If
             End If
         End If
+        ' The next opening of the dialog checks its edits again.
+        interprSaved = False
+        interprChanged = False
     End Sub
 
 

@@ -58,7 +58,7 @@ Partial Class frmLA
         Me.VScrollBar1.LargeChange = 5
         Me.VScrollBar1.Name = "VScrollBar1"
         Me.HelpProvider1.SetShowHelp(Me.VScrollBar1, CType(resources.GetObject("VScrollBar1.ShowHelp"), Boolean))
-        Me.VScrollBar1.Value = 1
+        Me.VScrollBar1.Value = 0
         '
         'labTrigger
         '

@@ -8,6 +8,7 @@ Imports System.Threading
 Friend Module Program
     Friend Window As frmLA
     Friend ReadOnly Messages As New List(Of String)
+    Friend StartMessages() As String
     Friend Answer As DialogResult = DialogResult.OK
 
     Private Sub Start()
@@ -21,12 +22,17 @@ Friend Module Program
         watcher.Start()
         For i As Integer = 1 To 600
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                If TypeOf f Is frmLA AndAlso f.IsHandleCreated Then Window = CType(f, frmLA)
+                If TypeOf f Is frmLA AndAlso f.Visible AndAlso f.IsHandleCreated Then Window = CType(f, frmLA)
             Next
-            If Window IsNot Nothing Then Exit For
+            Try
+                If Window IsNot Nothing AndAlso CBool(Window.Invoke(Function() Window.Visible)) Then Exit For
+            Catch ex As InvalidOperationException
+            End Try
+            Window = Nothing
             Thread.Sleep(100)
         Next
         Assert.NotNull(Window)
+        StartMessages = Messages.ToArray()
     End Sub
 
     Private Sub AnswerMessages()
@@ -54,4 +60,19 @@ Friend Module Program
         Start()
         Window.Invoke(code)
     End Sub
+
+    ''' <summary>Clicks a capture button and waits until the program has read and shown the capture.</summary>
+    Friend Sub Capture(ByVal button As Func(Of ToolStripItem))
+        Run(Sub() button().PerformClick())
+        For i As Integer = 1 To 200
+            Thread.Sleep(50)
+            If Run(Function() Global.LA.LA.isReady AndAlso Window.MenuStrip1.Enabled) Then Exit Sub
+        Next
+        Assert.True(False, "no capture within 10 s")
+    End Sub
+
+    ''' <summary>Channel k of sample s in the capture buffer (bit k of the 8-byte sample).</summary>
+    Friend Function Level(ByVal s As Long, ByVal k As Integer) As Integer
+        Return CInt((Runtime.InteropServices.Marshal.ReadInt64(Global.LA.LA.buffHandle, CInt(s * 8)) >> k) And 1)
+    End Function
 End Module
