@@ -61,6 +61,28 @@ Friend Module Program
         Window.Invoke(code)
     End Sub
 
+    ''' <summary>Queues code on the UI thread without waiting (for a click that opens a modal dialog).</summary>
+    Friend Sub Post(ByVal code As Action)
+        Start()
+        Window.BeginInvoke(code)
+    End Sub
+
+    ''' <summary>Waits until a form of type T is shown and returns it.</summary>
+    Friend Function WaitFor(Of T As Form)() As T
+        For i As Integer = 1 To 200
+            Dim f As T = Run(Function() Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible))
+            If f IsNot Nothing Then Return f
+            Thread.Sleep(50)
+        Next
+        Assert.True(False, GetType(T).Name & " not shown")
+        Return Nothing
+    End Function
+
+    ''' <summary>The program's default form instances (of the UI thread: use inside Run).</summary>
+    Friend Function Forms() As Global.LA.My.MyProject.MyForms
+        Return Global.LA.My.MyProject.Forms
+    End Function
+
     ''' <summary>Clicks a capture button and waits until the program has read and shown the capture.</summary>
     Friend Sub Capture(ByVal button As Func(Of ToolStripItem))
         Run(Sub() button().PerformClick())
