@@ -1,25 +1,119 @@
 Public Class FileTests
+    Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "la_files_" & Guid.NewGuid.ToString("N"))
+
+    Private Shared Sub SaveAs(ByVal fn As String)
+        Program.Post(Sub() Program.Window.miSaveAs.PerformClick())
+        Program.ChooseFile(Program.Window.SaveFileDialog1, fn)
+    End Sub
+
+    Private Shared Sub Open(ByVal fn As String)
+        Program.Post(Sub() Program.Window.miOpen.PerformClick())
+        Program.ChooseFile(Program.Window.OpenFileDialog1, fn)
+    End Sub
+
+    Private Shared Function Settings() As String
+        Return Program.Run(Function() Program.Window.tsbPreTrigger.SelectedIndex & "/" & Program.Window.tsbTime.SelectedIndex & "/" & ModLA.myTriggPos)
+    End Function
+
     <Fact>
-    Public Sub ExportExcel_WritesHeadersAndGridCells()
-        Dim fn As String = Path.Combine(Path.GetTempPath(), "la_export_test.xls")
-        Dim result As Integer = Program.Run(Function()
-                                                Dim rows As New List(Of clsGD)
-                                                For r As Integer = 0 To 1
-                                                    Dim v(35) As String
-                                                    For c As Integer = 0 To 35
-                                                        v(c) = (r * 100 + c).ToString
-                                                    Next
-                                                    rows.Add(New clsGD("t" & r, v(0), v(1), v(2), v(3), v(4), v(5), v(6), v(7), v(8), v(9), v(10), v(11),
-                                                             v(12), v(13), v(14), v(15), v(16), v(17), v(18), v(19), v(20), v(21), v(22), v(23),
-                                                             v(24), v(25), v(26), v(27), v(28), v(29), v(30), v(31), v(32), v(33), v(34), v(35)))
-                                                Next
-                                                Program.Window.dgvChannels.DataSource = rows
-                                                Return ModLA.SaveFileEXCEL(fn, Nothing)
-                                            End Function)
-        Assert.Equal(0, result)
+    Public Sub SaveAsThenOpen_RestoresCaptureAndSettings()
+        Directory.CreateDirectory(Dir)
+        Dim before As Integer = Program.Messages.Count
+        Program.Run(Sub() Program.Window.tsbPreTrigger.SelectedIndex = 1)
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+        Dim a = Program.Buffer(), aSettings = Settings()
+        SaveAs(Path.Combine(Dir, "a.la"))
+        Program.Run(Sub()
+                        Program.Window.tsbPreTrigger.SelectedIndex = 5
+                        Program.Window.tsbTime.SelectedIndex = 4
+                    End Sub)
+        Program.Capture(Function() Program.Window.tsbModeSingle)
+        Dim b = Program.Buffer(), bSettings = Settings()
+        SaveAs(Path.Combine(Dir, "b.la"))
+        Assert.NotEqual(a, b)
+        Assert.NotEqual(aSettings, bSettings)
+        Open(Path.Combine(Dir, "a.la"))
+        Assert.Equal(a, Program.Buffer())
+        Assert.Equal(aSettings, Settings())
+        Open(Path.Combine(Dir, "b.la"))
+        Assert.Equal(b, Program.Buffer())
+        Assert.Equal(bSettings, Settings())
+        ' Save (toolbar) writes a new capture to the opened file; Open (toolbar) reads it back.
+        Program.Run(Sub() Program.Window.tsbPreTrigger.SelectedIndex = 2)
+        Program.Capture(Function() Program.Window.tsbModeSingle)
+        Dim c = Program.Buffer(), cSettings = Settings()
+        Program.Run(Sub() Program.Window.tsbSave.PerformClick())
+        Open(Path.Combine(Dir, "a.la"))
+        Program.Post(Sub() Program.Window.tsbOpen.PerformClick())
+        Program.ChooseFile(Program.Window.OpenFileDialog1, Path.Combine(Dir, "b.la"))
+        Assert.Equal(c, Program.Buffer())
+        Assert.Equal(cSettings, Settings())
+        Assert.Equal(before, Program.Messages.Count)
+        ' A .la whose settings (.xml) are missing is refused and the capture stays.
+        File.Copy(Path.Combine(Dir, "a.la"), Path.Combine(Dir, "c.la"))
+        Open(Path.Combine(Dir, "c.la"))
+        Assert.StartsWith("Error 761", Program.Messages.Last())
+        Assert.Equal(b, Program.Buffer())
+        Program.Run(Sub()
+                        Program.Window.tsbPreTrigger.SelectedIndex = 0
+                        Program.Window.tsbTime.SelectedIndex = 0
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub New_LoadsDefaultSettingsBesideTheProgram()
+        Directory.CreateDirectory(Dir)
+        Dim defaultLa As String = Path.Combine(Program.Run(Function() Application.StartupPath), "Default.la")
+        Try
+            Program.Run(Sub() Program.Window.tsbPreTrigger.SelectedIndex = 3)
+            Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+            SaveAs(defaultLa)
+            Program.Run(Sub()
+                            Program.Window.tsbPreTrigger.SelectedIndex = 6
+                            Program.Window.miNew.PerformClick()
+                            Assert.Equal(3, Program.Window.tsbPreTrigger.SelectedIndex)
+                            Program.Window.tsbPreTrigger.SelectedIndex = 0
+                        End Sub)
+        Finally
+            For Each ext In {".la", ".xsd", ".xml"}
+                File.Delete(Path.ChangeExtension(defaultLa, ext))
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExportExcel_WritesTheCapturedList()
+        Directory.CreateDirectory(Dir)
+        Dim fn As String = Path.Combine(Dir, "list.xls")
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+        Dim grid = Program.Run(Function()
+                                   Program.Window.TabControl1.SelectedTab = Program.Window.TabPage2
+                                   Application.DoEvents()
+                                   Return Program.Window.dgvChannels.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+                                          Select(Function(r) String.Join(vbTab, r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))).ToList()
+                               End Function)
+        Program.Post(Sub() Program.Window.miXLSToolStrip.PerformClick())
+        Program.ChooseFile(Program.Window.SaveFileDialog1, fn)
+        Program.Run(Sub() Program.Window.TabControl1.SelectedTab = Program.Window.TabPage1)
         Dim lines() As String = File.ReadAllLines(fn)
         Assert.Equal("Time" & vbTab & "CH0" & vbTab & "CH1", String.Join(vbTab, lines(0).Split(ControlChars.Tab).Take(3)))
-        Assert.Equal("t1" & vbTab & "100" & vbTab & "101", String.Join(vbTab, lines(2).Split(ControlChars.Tab).Take(3)))
         Assert.Equal("X3", lines(0).Split(ControlChars.Tab)(36))
+        Assert.True(grid.Count >= 2)
+        Assert.Equal(grid, lines.Skip(1).Take(grid.Count))
+        Assert.Contains("1", grid(1).Split(ControlChars.Tab).Skip(1))
+    End Sub
+
+    <Fact>
+    Public Sub Close_WithUnsavedCapture_AsksAndCancelKeepsTheWindow()
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+        Dim before As Integer = Program.Messages.Count
+        Program.Answer = DialogResult.Cancel
+        Try
+            Program.Run(Sub() Program.Window.miExit.PerformClick())
+        Finally
+            Program.Answer = DialogResult.OK
+        End Try
+        Assert.Equal(before + 1, Program.Messages.Count)
+        Assert.True(Program.Run(Function() Program.Window.Visible AndAlso Not basics.isSaved))
     End Sub
 End Class

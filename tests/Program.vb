@@ -93,6 +93,37 @@ Friend Module Program
         Assert.True(False, "no capture within 10 s")
     End Sub
 
+    ''' <summary>Answers a file dialog that a queued click opened, as a user types a name and presses Open/Save.</summary>
+    Friend Sub ChooseFile(ByVal dialog As FileDialog, ByVal fileName As String)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim field = Function(name As String) GetType(FileDialog).GetField(name, flags).GetValue(dialog)
+        For i As Integer = 1 To 200
+            Thread.Sleep(50)
+            Dim form As Form = field("form")
+            If form IsNot Nothing AndAlso Run(Function() form.Visible) Then Exit For
+        Next
+        Run(Sub()
+                CType(field("fileNameComboBox"), ComboBox).Text = fileName
+                CType(field("openSaveButton"), Button).PerformClick()
+            End Sub)
+        Dim dlg As Form = field("form")
+        For i As Integer = 1 To 200
+            Thread.Sleep(50)
+            If Not Run(Function() dlg.Visible) Then Exit For
+        Next
+        Thread.Sleep(200)
+        Run(Sub() Application.DoEvents())
+    End Sub
+
+    ''' <summary>The whole capture buffer.</summary>
+    Friend Function Buffer() As Byte()
+        Return Run(Function()
+                       Dim b(CInt(Global.LA.LA.myHWInfo.samples_max * 8) - 1) As Byte
+                       Runtime.InteropServices.Marshal.Copy(Global.LA.LA.buffHandle, b, 0, b.Length)
+                       Return b
+                   End Function)
+    End Function
+
     ''' <summary>Channel k of sample s in the capture buffer (bit k of the 8-byte sample).</summary>
     Friend Function Level(ByVal s As Long, ByVal k As Integer) As Integer
         Return CInt((Runtime.InteropServices.Marshal.ReadInt64(Global.LA.LA.buffHandle, CInt(s * 8)) >> k) And 1)
