@@ -200,6 +200,7 @@ Partial Public Class frmAssignment2
                         Next
 
                         lines(Line).special = False
+                        lines(Line).multi = False
                         lines(Line).type = ""
                     Catch ex As Exception
                         MsgBox(myName & ": " & ex.GetType.Name & " / " & ex.Message & "(3)")

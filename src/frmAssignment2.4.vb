@@ -225,11 +225,8 @@ Partial Public Class frmAssignment2
                 For Each myControl In Me.TableLayoutPanel1.Controls
                     If (TypeOf myControl Is Label) Then
                         myLabel = CType(myControl, Label)
-                        ' The suffix after five characters is compared as text, so only the exact
-                        ' channel number matches. Every Label in the panel needs a name at least
-                        ' five characters long; a shorter one throws and skips the colour and type
-                        ' updates that follow in the same Try.
-                        If myLabel.Name.Substring(5) = CStr(myKanalNo) Then
+                        ' Only a label in this channel's row (row 0 holds the headers).
+                        If Me.TableLayoutPanel1.GetRow(myLabel) = myKanalNo + 1 Then
                             myLabel.Text = myButton.Text
                         End If
                     End If

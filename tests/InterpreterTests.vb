@@ -8,6 +8,7 @@ Public Class InterpreterTests
         Program.Post(Sub() Program.Window.miChannelAssignment.PerformClick())
         Dim dlg As frmAssignment2 = Program.WaitFor(Of frmAssignment2)()
         Program.Run(Sub() dlg.btnCancel.PerformClick())
+        Program.WaitClosed(dlg)
     End Sub
 
     ''' <summary>Sets an interpreter on a special line and restarts the decoders as the settings dialog does.</summary>

@@ -38,15 +38,18 @@ Friend Module Program
     Private Sub AnswerMessages()
         Do
             Thread.Sleep(50)
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                If f.GetType.Name = "MessageBoxForm" AndAlso f.IsHandleCreated Then
-                    Dim text As String = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                    SyncLock Messages
-                        Messages.Add(text)
-                    End SyncLock
-                    f.Invoke(Sub() f.DialogResult = Answer)
-                End If
-            Next
+            Try
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If f.GetType.Name = "MessageBoxForm" AndAlso f.IsHandleCreated AndAlso f.Visible Then
+                        Dim text As String = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                        SyncLock Messages
+                            Messages.Add(text)
+                        End SyncLock
+                        f.Invoke(Sub() f.DialogResult = Answer)
+                    End If
+                Next
+            Catch ex As Exception      ' the collection changed while it was read: look again
+            End Try
         Loop
     End Sub
 
@@ -67,16 +70,30 @@ Friend Module Program
         Window.BeginInvoke(code)
     End Sub
 
-    ''' <summary>Waits until a form of type T is shown and returns it.</summary>
+    ''' <summary>Waits until a form of type T is shown and active, as a user sees it, and returns it.</summary>
     Friend Function WaitFor(Of T As Form)() As T
         For i As Integer = 1 To 200
             Dim f As T = Run(Function() Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible))
-            If f IsNot Nothing Then Return f
+            If f IsNot Nothing Then
+                Thread.Sleep(500)      ' the window manager activates it
+                Run(Sub() Application.DoEvents())
+                Return f
+            End If
             Thread.Sleep(50)
         Next
-        Assert.True(False, GetType(T).Name & " not shown")
+        Assert.True(False, GetType(T).Name & " not shown; open: " & Run(Function() String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.Name & ":" & f.Visible))) & " " & String.Join("|", Messages))
         Return Nothing
     End Function
+
+    ''' <summary>Waits until a modal dialog has closed and the code that opened it has gone on.</summary>
+    Friend Sub WaitClosed(ByVal dialog As Form)
+        For i As Integer = 1 To 200
+            Thread.Sleep(50)
+            If Not Run(Function() dialog.Visible) Then Exit For
+        Next
+        Thread.Sleep(300)
+        Run(Sub() Application.DoEvents())
+    End Sub
 
     ''' <summary>The program's default form instances (of the UI thread: use inside Run).</summary>
     Friend Function Forms() As Global.LA.My.MyProject.MyForms
@@ -106,13 +123,7 @@ Friend Module Program
                 CType(field("fileNameComboBox"), ComboBox).Text = fileName
                 CType(field("openSaveButton"), Button).PerformClick()
             End Sub)
-        Dim dlg As Form = field("form")
-        For i As Integer = 1 To 200
-            Thread.Sleep(50)
-            If Not Run(Function() dlg.Visible) Then Exit For
-        Next
-        Thread.Sleep(200)
-        Run(Sub() Application.DoEvents())
+        WaitClosed(field("form"))
     End Sub
 
     ''' <summary>The whole capture buffer.</summary>
