@@ -957,10 +957,9 @@ Public Class LA
             If startMeasure <> 0 Then ErrHandler(startMeasure, msg, False, "")
 
             ' The loop takes no lock while pumping messages with DoEvents, so the progress worker
-            ' can query the device; stopMeasure called from the UI sets "A" to end it.
+            ' can query the device; stopMeasure or Abort called from the UI sets "A" to end it,
+            ' checked right after the messages are pumped, before another start.
             Do ' Endlosschleife bis Abbruch in Backgroundworker
-
-                Application.DoEvents()
 
                 ' keine Verarbeitung, wenn Backgroundworker beschäftigt ist
                 ' kann passieren, wenn Mausrad du und runter geklickt wird
@@ -1080,6 +1079,7 @@ Public Class LA
                         End If
                     End If
                 End If
+                Application.DoEvents()
             Loop Until myMode = "A"
     End Function
 

@@ -100,6 +100,9 @@ Public Class InterpreterDialogTests
 
         dlg = OpenAssignment()
         Close(dlg, Function() dlg.btnCancel)
-        Program.Run(Sub() Program.Window.tsbTime.SelectedIndex = 0)
+        Program.Run(Sub()
+                        Program.Forms.frmConfigCh.restartInterpreter()
+                        Program.Window.tsbTime.SelectedIndex = 0
+                    End Sub)
     End Sub
 End Class
