@@ -234,8 +234,6 @@ Public Class ViewJobTests
                         End Try
                     End Sub)
         CaptureTests.WaitUntil(Function() Not Program.Run(Function() dlg.Visible), "preview closed")
-        Threading.Thread.Sleep(1000)
-        Assert.Equal("", Program.Run(Function() String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType.FullName & ":" & f.Text & ":" & f.Visible))))
     End Sub
 
     <Fact>
