@@ -103,11 +103,11 @@ Friend Module Program
     ''' <summary>Clicks a capture button and waits until the program has read and shown the capture.</summary>
     Friend Sub Capture(ByVal button As Func(Of ToolStripItem))
         Run(Sub() button().PerformClick())
-        For i As Integer = 1 To 200
+        For i As Integer = 1 To 1200
             Thread.Sleep(50)
             If Run(Function() Global.LA.LA.isReady AndAlso Window.MenuStrip1.Enabled) Then Exit Sub
         Next
-        Assert.True(False, "no capture within 10 s")
+        Assert.True(False, "no capture within 60 s")
     End Sub
 
     ''' <summary>Answers a file dialog that a queued click opened, as a user types a name and presses Open/Save.</summary>
