@@ -240,10 +240,14 @@ int32_t LA_StartSampling(void)
     return 0;
 }
 
+/* Each status query takes a device's round trip over USB, about 2 ms, as the real analyser's. */
 int32_t LA_GetStatus(uint32_t mode)
 {
     double f;
-    int ph = phase(&f);
+    int ph;
+    struct timespec rtt = { 0, 2000000L };
+    nanosleep(&rtt, NULL);
+    ph = phase(&f);
     if (mode == 0) return ph;
     if (mode == 1) {
         if (ph == 1) return (int32_t)(pre_samples * f);

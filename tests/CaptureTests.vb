@@ -62,12 +62,18 @@ Public Class CaptureTests
                 Program.Run(Sub() ModLA.trigger1(7) = second)
                 WaitUntil(Function() Program.Level(0, 7) = If(second = "O"c, 1, 0), "next capture with " & second)
                 If ending = "Stop" Then
-                    ' Stop is clickable in the pause between two captures, when the toolbar is enabled.
-                    WaitUntil(Function() Program.Run(Function()
-                                                         If Not Program.Window.ToolStrip1.Enabled Then Return False
-                                                         Program.Window.tsbModeStop.PerformClick()
-                                                         Return True
-                                                     End Function), "Stop clickable")
+                    ' Stop is clickable in the pause between two captures, when the toolbar is
+                    ' enabled: it is clicked as soon as that happens.
+                    Dim clickStop As EventHandler = Sub(s, e)
+                                                        Dim bar = Program.Window.ToolStrip1
+                                                        If bar.Enabled Then bar.BeginInvoke(Sub() If bar.Enabled Then Program.Window.tsbModeStop.PerformClick())
+                                                    End Sub
+                    Program.Run(Sub() AddHandler Program.Window.ToolStrip1.EnabledChanged, clickStop)
+                    Try
+                        WaitUntil(Function() done, "Stop clicked")
+                    Finally
+                        Program.Run(Sub() RemoveHandler Program.Window.ToolStrip1.EnabledChanged, clickStop)
+                    End Try
                 Else
                     WaitUntil(Function() Program.Run(Function()
                                                          Dim p = Program.Forms.frmProgress
