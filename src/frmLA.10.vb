@@ -584,6 +584,8 @@ Partial Public Class frmLA
 
                         SyncLock myLA
                             myExcelFile = SaveFileDialog1.FileName
+                            ' The Table tab's routine fills dgvChannels from the current capture.
+                            TabPage2_Enter(sender, e)
                             ' The lock keeps myChannels from being changed while it is written.
                             myErr = SaveFileEXCEL(myExcelFile, LA.myChannels)
                         End SyncLock

@@ -85,16 +85,25 @@ Public Class FileTests
     Public Sub ExportExcel_WritesTheCapturedList()
         Directory.CreateDirectory(Dir)
         Dim fn As String = Path.Combine(Dir, "list.xls")
+        ' The rows of the Table tab, opened and left again.
+        Dim table = Function() Program.Run(Function()
+                                               Program.Window.TabControl1.SelectedTab = Program.Window.TabPage2
+                                               Application.DoEvents()
+                                               Program.Window.TabControl1.SelectedTab = Program.Window.TabPage1
+                                               Return Program.Window.dgvChannels.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+                                                      Select(Function(r) String.Join(vbTab, r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))).ToList()
+                                           End Function)
+        ' An earlier capture at another clock was seen in the Table tab; the export follows a new
+        ' capture at once, with the Signals tab shown.
+        Program.Run(Sub() Program.Window.tsbTime.SelectedIndex = 4)
         Program.Capture(Function() Program.Window.tsbTriggerIgnore)
-        Dim grid = Program.Run(Function()
-                                   Program.Window.TabControl1.SelectedTab = Program.Window.TabPage2
-                                   Application.DoEvents()
-                                   Return Program.Window.dgvChannels.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
-                                          Select(Function(r) String.Join(vbTab, r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))).ToList()
-                               End Function)
+        Dim old = table()
+        Program.Run(Sub() Program.Window.tsbTime.SelectedIndex = 0)
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
         Program.Post(Sub() Program.Window.miXLSToolStrip.PerformClick())
         Program.ChooseFile(Program.Window.SaveFileDialog1, fn)
-        Program.Run(Sub() Program.Window.TabControl1.SelectedTab = Program.Window.TabPage1)
+        Dim grid = table()
+        Assert.NotEqual(old, grid)
         Dim lines() As String = File.ReadAllLines(fn)
         Assert.Equal("Time" & vbTab & "CH0" & vbTab & "CH1", String.Join(vbTab, lines(0).Split(ControlChars.Tab).Take(3)))
         Assert.Equal("X3", lines(0).Split(ControlChars.Tab)(36))
