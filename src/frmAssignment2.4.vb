@@ -89,6 +89,7 @@ Partial Public Class frmAssignment2
                         ' checked and the combobox stays disabled from the loop above.
                         ModLA.lines(myKanalNo).special = False
                         ModLA.lines(myKanalNo).type = ""
+                        ModLA.lines(myKanalNo).multi = False
                         ' Update form
                         For Each myControl In Me.TableLayoutPanel1.Controls
                             If (TypeOf myControl Is Button) Then

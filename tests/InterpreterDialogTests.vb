@@ -48,6 +48,28 @@ Public Class InterpreterDialogTests
     End Sub
 
     <Fact>
+    Public Sub SpecialThenCancelInInterpreterSettings_LineShowsItsSignal()
+        Dim dlg = OpenAssignment()
+        Program.Post(Sub() CType(dlg.TableLayoutPanel1.Controls("cbS12"), CheckBox).Checked = True)
+        Dim cfg As frmConfigCh = Program.WaitFor(Of frmConfigCh)()
+        Program.Answer = DialogResult.No          ' should changes be saved? No
+        Try
+            Program.Run(Sub() cfg.btnCancel.PerformClick())
+            Program.WaitClosed(cfg)
+        Finally
+            Program.Answer = DialogResult.OK
+        End Try
+        Close(dlg, Function() dlg.btnOK)
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+        Program.Run(Sub()
+                        ' The view draws the runs of a connected line that is neither multi nor special.
+                        Assert.False(ModLA.lines(12).multi OrElse ModLA.lines(12).special)
+                        Assert.True(ModLA.lines(12).connected)
+                        Assert.Contains(Dev.logiData.Take(CInt(Dev.anzLogiData)), Function(r) ModLA.lines(r.channel).signal = 12 AndAlso r.len > 0)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BusAndUart_SetInTheDialogs_DecodeDrawAndSurviveSaveOpen()
         Dim before As Integer = Program.Messages.Count
         Dim dir As String = Path.Combine(Path.GetTempPath(), "la_ip_" & Guid.NewGuid.ToString("N"))
