@@ -272,6 +272,9 @@ Partial Public Class frmLA
                 strMessage = My.Resources.LAStrings.strLanguage & ": " & myLanguage
                 MsgBox(strMessage)
             End If
+        Else
+            ' Not OK: the language from before the dialog is kept.
+            myLanguage = myInputLang
         End If
     End Sub
 

@@ -63,4 +63,34 @@ Public Class ViewTests
                     End Sub)
         Assert.StartsWith("Error 145: Zeitüberschreitung", Program.Messages(before))
     End Sub
+
+    <Fact>
+    Public Sub Language_CancelKeepsIt_OkWritesLangTxt()
+        Dim langFile As String = Path.Combine(Program.Run(Function() Application.StartupPath), "LANG.txt")
+        Dim had As Boolean = File.Exists(langFile), text As String = If(had, File.ReadAllText(langFile), "")
+        Dim lang As String = Program.Run(Function() ModLA.myLanguage)
+        ' Extras > Language, Deutsch, then the given button; returns what the program said.
+        Dim choose = Function(button As Func(Of frmChangeLang, Button)) As List(Of String)
+                         Dim before As Integer = Program.Messages.Count
+                         Program.Post(Sub() Program.Window.miChangeLanguage.PerformClick())
+                         Dim dlg = Program.WaitFor(Of frmChangeLang)()
+                         Program.Run(Sub()
+                                         dlg.RadioButton2.PerformClick()
+                                         button(dlg).PerformClick()
+                                     End Sub)
+                         Program.WaitClosed(dlg)
+                         Return Program.Messages.Skip(before).ToList()
+                     End Function
+        Try
+            Assert.Empty(choose(Function(d) d.btnCancel))
+            Assert.Equal(lang, Program.Run(Function() ModLA.myLanguage))
+            Assert.Equal(text, If(File.Exists(langFile), File.ReadAllText(langFile), ""))
+            Dim said = choose(Function(d) d.btnOK)
+            Assert.Equal("de", File.ReadAllText(langFile))
+            Assert.Contains(Global.LA.My.Resources.LAStrings.strNote1012, said)
+        Finally
+            Program.Run(Sub() ModLA.myLanguage = lang)
+            If had Then File.WriteAllText(langFile, text) Else File.Delete(langFile)
+        End Try
+    End Sub
 End Class
