@@ -16,12 +16,6 @@ Public Class CaptureTests
         Assert.True(False, what & " not met within 30 s")
     End Sub
 
-    ''' <summary>Clicks a capture item and waits until the capture is read and drawn.</summary>
-    Friend Shared Sub Capture(ByVal item As Func(Of ToolStripItem))
-        Program.Run(Sub() item().PerformClick())
-        WaitUntil(Function() Program.Run(Function() Dev.isReady AndAlso Program.Window.MenuStrip1.Enabled), "capture")
-    End Sub
-
     ''' <summary>A mouse button released over a control, as the control reports it to its handlers.</summary>
     Friend Shared Sub Mouse(ByVal c As Control, ByVal evt As String, ByVal b As MouseButtons, Optional ByVal x As Integer = 5)
         GetType(Control).GetMethod(evt, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(b, 1, x, 5, 0)})
@@ -125,7 +119,7 @@ Public Class CaptureTests
     Public Sub NoTrigger_CapturesFromTheStart()
         Program.Run(Sub() ModLA.trigger1(7) = "O"c)
         For Each item In New Func(Of ToolStripItem)() {Function() Program.Window.tsbTriggerIgnore, Function() Program.Window.miTriggerIgnore}
-            Capture(item)
+            Program.Capture(item)
             Assert.Equal(1UI, Program.Run(Function() Dev.myLAConf.trigger_ignore))
             ' Sample s holds counter s \ 16: CH7 first high at 2048, whatever the condition.
             Assert.Equal(0, Program.Level(2047, 7))
@@ -151,7 +145,7 @@ Public Class CaptureTests
                         Mouse(w.pbTR1_7, "OnMouseUp", MouseButtons.Left)     ' U -> O: CH7 high
                         Assert.Equal("O"c, ModLA.trigger1(7))
                     End Sub)
-        Capture(Function() Program.Window.tsbModeSingle)
+        Program.Capture(Function() Program.Window.tsbModeSingle)
         Dim p As Long = TriggerAt()
         Assert.Equal(1, Program.Level(p, 7))
         Assert.Equal(0, Program.Level(p - 1, 7))
@@ -162,7 +156,7 @@ Public Class CaptureTests
                         Assert.Equal("O"c, ModLA.trigger2(6))
                         Program.Window.clbHelper0.SelectedIndex = 2
                     End Sub)
-        Capture(Function() Program.Window.tsbModeSingle)
+        Program.Capture(Function() Program.Window.tsbModeSingle)
         Assert.Equal({1, 0, 0}, {Program.Level(p, 6), Program.Level(p - 1, 6), Program.Level(p, 7)})
         ResetTriggers()
     End Sub
@@ -178,14 +172,14 @@ Public Class CaptureTests
                         Assert.False(Program.Window.clbHelper0.GetItemChecked(0))
                     End Sub)
         Try
-            Capture(Function() Program.Window.tsbModeSingle)
+            Program.Capture(Function() Program.Window.tsbModeSingle)
             Dim p As Long = TriggerAt()
             Assert.Equal({1, 1, 0}, {Program.Level(p, 6), Program.Level(p, 7), Program.Level(p - 1, 6)})
             Program.Run(Sub()
                             Program.Window.clbHelper1.SelectedIndex = 2   ' H1 = T2
                             Program.Window.clbTriggSel1.SelectedIndex = 1 ' trigger on H1
                         End Sub)
-            Capture(Function() Program.Window.tsbModeSingle)
+            Program.Capture(Function() Program.Window.tsbModeSingle)
             Assert.Equal({1, 0, 0}, {Program.Level(p, 6), Program.Level(p, 7), Program.Level(p - 1, 6)})
             Program.Run(Sub()
                             Program.Window.clbTriggSel1.SelectedIndex = 0
@@ -193,7 +187,7 @@ Public Class CaptureTests
                             Program.Window.clbTriggSel2.SelectedIndex = 1 ' valid for ...
                             Program.Window.txtCounter.Text = "300"        ' ... 300 samples
                         End Sub)
-            Capture(Function() Program.Window.tsbModeSingle)
+            Program.Capture(Function() Program.Window.tsbModeSingle)
             Assert.Equal(300UI, Program.Run(Function() Dev.myLAConf.trigger_Counter0))
             Assert.Equal({1, 1, 0}, {Program.Level(p, 7), Program.Level(p - 299, 7), Program.Level(p - 300, 7)})
         Finally
@@ -208,7 +202,7 @@ Public Class CaptureTests
                         Program.Window.tsbTime.SelectedIndex = 3        ' 1 MHz
                         Program.Window.tsbPreTrigger.SelectedIndex = 5  ' 6/8
                     End Sub)
-        Capture(Function() Program.Window.tsbModeSingle)
+        Program.Capture(Function() Program.Window.tsbModeSingle)
         Program.Run(Sub()
                         Dim w = Program.Window
                         Assert.Equal(1000000UI, Dev.myLAConf.sample_clock)
@@ -222,7 +216,7 @@ Public Class CaptureTests
                         Assert.Equal(Global.LA.My.Resources.LAStrings.strClock, w.ToolStripLabel2.Text)
                         Assert.Equal({"External clock, rising edge", "External clock, falling edge"}, w.tsbTime.Items.Cast(Of String))
                     End Sub)
-        Capture(Function() Program.Window.tsbModeSingle)
+        Program.Capture(Function() Program.Window.tsbModeSingle)
         Program.Run(Sub()
                         Dim w = Program.Window
                         Assert.Equal({1UI, 1UI}, {Dev.myLAConf.sample_intern_extern, Dev.myLAConf.sample_clock})

@@ -15,7 +15,7 @@ Public Class ViewJobTests
     Private Shared Sub CaptureAt100MHz()
         If Program.Run(Function() ModLA.myConfSC = 100000000 AndAlso "SCA".Contains(basics.myMode) AndAlso Dev.anzLogiData > 0) Then Exit Sub
         Program.Run(Sub() Program.Window.tsbTime.SelectedIndex = 0)
-        CaptureTests.Capture(Function() Program.Window.tsbModeSingle)
+        Program.Capture(Function() Program.Window.tsbModeSingle)
     End Sub
 
     Private Shared Function Plain() As IEnumerable(Of Integer)
