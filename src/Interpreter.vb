@@ -107,6 +107,7 @@ Public Class Interpreter
         Catch ex As Exception
             result = ErrBase + 245
             MsgBox("Fehler: " & Reference & ex.GetType.Name & " / " & ex.Message)
+            Return str
         End Try
         ' Exactly 32 ANSI bytes are read from the driver pointer, and Trim removes only
         ' surrounding spaces.
@@ -331,7 +332,7 @@ DoSleep:
         '-------------------------------------------------------------------------------------
         ReDim buff(buffSize)
         Try
-            Marshal.Copy(pData, buff, 0, buffSize + 1)
+            Marshal.Copy(pData, buff, 0, buffSize)
         Catch ex As Exception
             index = ErrBase + 231
             MsgBox("Fehler: " & Reference & ex.GetType.Name & " / " & ex.Message)
@@ -457,7 +458,7 @@ DoSleep:
         '-------------------------------------------------------------------------------------
         ReDim buff(buffSize)
         Try
-            Marshal.Copy(pData, buff, 0, buffSize + 1)
+            Marshal.Copy(pData, buff, 0, buffSize)
         Catch ex As Exception
             result = ErrBase + 231
             MsgBox("Fehler: " & Reference & ex.GetType.Name & " / " & ex.Message)

@@ -1312,12 +1312,11 @@ Public Class LA
             res = open()
             If res <> 0 Then
                 ErrHandler(res, "LA:runSingle", False, "")
-                Exit Function
+                Return res
             End If
 
-            ' The check's code is overwritten by close(); check failures are reported inside
-            ' checkHardware.
-            res = checkHardware(mtype, tname, cb)
+            ' The check's code is returned; check failures are reported inside checkHardware.
+            testHardware = checkHardware(mtype, tname, cb)
             res = close()
             OutputDebugString("|PC| backgroundworker | LA_Close: result=" & res.ToString)
             If res <> 0 Then
@@ -1443,7 +1442,7 @@ Public Class LA
         SyncLock Me
             ' Count query: count 0 with cb 0 returns the number of devices.
             anzDev = getDevices(0, s, 0)
-            For i = 1 To anzDev
+            For i = 1 To Math.Min(anzDev, 20)
                 ' nur USB-Geräte abfragen 
                 res = getDevices(i, s, 100)
                 OutputDebugString("tsbRefreshDevice :  anzDev = " & anzDev.ToString)
@@ -1471,6 +1470,8 @@ Public Class LA
                     If onlyCheck = True Then
                         refreshDevices = ok
                         RaiseEvent valueChanged()
+                        close()
+                        inCheck = False
                         Exit Function
                     End If
                 End If
@@ -1539,7 +1540,7 @@ Public Class LA
                         timArr(i).str = ""
                         res = getParams(1, 1, i, s, 100)
 
-                        If Not IsNumeric(res) Then
+                        If res <= 0 Then
                             res = 573
                             ErrHandler(res, msg, False, "")
                             Application.Exit()
@@ -1599,7 +1600,7 @@ Public Class LA
                         res = getParams(0, 1, i, s, 100)
                         OutputDebugString("Parameter: " & i.ToString & "= " & s)
 
-                        If Not IsNumeric(res) Then
+                        If res <= 0 Then
                             res = 573
                             ErrHandler(res, msg, False, "")
                             Application.Exit()

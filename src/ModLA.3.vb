@@ -656,6 +656,8 @@ Partial Module ModLA
         Catch ex As Exception
             status = 146
             MsgBox("Fehler: " & fName & ex.GetType.Name & " / " & ex.Message)
+            fsWriteXsd.Close()
+            fsWriteXml.Close()
         End Try
 ' The empty-name path jumps straight here, with 140 already set.
 LEndFunction:

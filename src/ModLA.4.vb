@@ -40,6 +40,8 @@ Partial Module ModLA
                 runfehler = 157
                 ErrHandler(runfehler, strModProc, False, "")
                 OpenConfig = runfehler
+                fIn.Close()
+                Exit Function
             End If
 
             ' Each line is converted implicitly to the field's type. A non-numeric line throws,
@@ -183,9 +185,8 @@ Partial Module ModLA
 
             Try
                 fIn.Close()
-                ' This is the only place the result becomes 0. It replaces any code 151 to 154 set
-                ' above once the close succeeds.
-                runfehler = 0
+                ' This is the only place the result becomes 0; a code 151 to 154 set above stays.
+                If runfehler = -1 Then runfehler = 0
             Catch ex As Exception
                 runfehler = 155
                 MsgBox("Fehler: " + strModProc + ex.GetType.Name + " / " + ex.Message)

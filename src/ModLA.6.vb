@@ -22,7 +22,7 @@ Partial Module ModLA
             retval = Open100712(fnXsd, fnXml, conf, hwi, scrollValue)
         Else
             retval = OpenCurrentConfigDS(fnXsd, fnXml, conf, hwi, scrollValue)
-            Exit Function
+            Return retval
         End If
 
         OpenOldConfigDS = retval
@@ -86,6 +86,9 @@ Partial Module ModLA
         Catch ex As Exception
             errval = 151
             MsgBox("Fehler: " & act_info & ex.GetType.Name & " / " & ex.Message)
+            fsXsd.Close()
+            fsXml.Close()
+            GoTo ende
         End Try
 
         dtConfig = dsConfig.Tables("dtConfig")

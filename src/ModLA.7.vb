@@ -36,6 +36,8 @@ Partial Module ModLA
         dtLines.Clear()
         dtCVal1.Clear()
         dtCVal2.Clear()
+        dtAssignment.Clear()
+        dtselInterpreter.Clear()
 
         ' Daten einlesen
         Try
@@ -48,6 +50,8 @@ Partial Module ModLA
         Catch ex As Exception
             r = 151
             MsgBox("Fehler: " & myName & ex.GetType().Name & " / " & ex.Message)
+            sr.Close()
+            sr1.Close()
         End Try
 
         dtConfig = dsConfig.Tables("dtConfig")
@@ -186,11 +190,12 @@ Partial Module ModLA
                 Else
                     frmLA.VScrollBar1.Value = 0
                 End If
-                ' When dres1 is missing, the warning is shown and myConfSC keeps whatever value it
-                ' had before this call.
+                ' When dres1 is missing, the warning is shown and myConfSC is reset to 0, so the
+                ' sample clock from timArr is used.
                 If Not dr("dres1") Is DBNull.Value Then
                     myConfSC = dr("dres1")
                 Else
+                    myConfSC = 0
                     MsgBox("Achtung: Gemessene Frequenz nicht in der Datei vorhanden! Interpreter-Daten können ggf. nicht angezeigt werden.")
                 End If
                 If Not dr("sres1") Is DBNull.Value Then

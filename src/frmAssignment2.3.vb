@@ -118,13 +118,13 @@ Partial Public Class frmAssignment2
             Dim separator1 As Char() = par1
             For row = 0 To anzInterpreter - 1 ' StationNo......
 
-                ' Parameter number 0 asks only for the count of parameters. A zero count ends the
-                ' whole Load here, so later interpreters and all controls below stay unfilled.
+                ' Parameter number 0 asks only for the count of parameters. With a zero count there
+                ' is nothing to read for this interpreter, and the next one follows.
                 pos = myInterpreter.getInterpreterConfiguration(CUInt(row + 1), 0, str0, 0, sel, 0)
                 '' get count of parameters
                 interprArr(row).cntPar = pos
                 If pos = 0 Then
-                    Exit Sub
+                    Continue For
                 End If
                 If pos > 10 Then
                     err = 572

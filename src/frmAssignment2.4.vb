@@ -85,11 +85,12 @@ Partial Public Class frmAssignment2
                 Else
                     ' Set special flag and type to default
                     Try
-                        ' Cancelling reverts only the model and the button. The checkbox stays
-                        ' checked and the combobox stays disabled from the loop above.
+                        ' Cancelling reverts the model and the button, and unchecks the checkbox,
+                        ' which enables the combobox again.
                         ModLA.lines(myKanalNo).special = False
                         ModLA.lines(myKanalNo).type = ""
                         ModLA.lines(myKanalNo).multi = False
+                        myCheckbox.Checked = False
                         ' Update form
                         For Each myControl In Me.TableLayoutPanel1.Controls
                             If (TypeOf myControl Is Button) Then
@@ -127,6 +128,8 @@ Partial Public Class frmAssignment2
             Try
                 ModLA.lines(myKanalNo).special = False
                 ModLA.lines(myKanalNo).type = ""
+                ' The interpreter selected so far (selNo is 1-based), before the reset below.
+                myInterpreter.interprNo = Math.Max(ModLA.selInterpreter(myKanalNo).selNo - 1, 0)
                 ' reset interpreter selection
                 ModLA.selInterpreter(myKanalNo).selNo = 0
                 ModLA.selInterpreter(myKanalNo).selName = ""
@@ -157,7 +160,6 @@ Partial Public Class frmAssignment2
                 MsgBox(myProcedure + ": " + ex.GetType.Name + " / " + ex.Message + "(5)")
             End Try
 
-            myInterpreter.interprNo = ModLA.selInterpreter(myKanalNo).selNo
             Try
                 Dim myCntPar As Integer
                 Dim myCboNameAusw As String
@@ -275,10 +277,12 @@ Partial Public Class frmAssignment2
         selKanalNo = CInt(myCombobox.Name.Substring(5))
         selIndex = myCombobox.SelectedIndex
         Try
-            ' Indices 0 and 1 store False and any later entry stores True. Only the cell of the
-            ' new index is written, so choosing 3 and then 4 on channel k leaves both (k,3) and
-            ' (k,4) True. A cleared selection gives -1, which lies outside the array and ends in
-            ' the message box.
+            ' Indices 0 and 1 store False and any later entry stores True. The channel's row is
+            ' cleared first, so only the new index is marked. A cleared selection gives -1, which
+            ' lies outside the array and ends in the message box.
+            For i As Integer = 0 To noOfChannelsDefault
+                ModLA.assignment(selKanalNo, i) = False
+            Next
             If selIndex > 1 Then
                 ModLA.assignment(selKanalNo, selIndex) = True
             Else

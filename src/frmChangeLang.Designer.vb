@@ -65,7 +65,7 @@ Partial Class frmChangeLang
         '
         resources.ApplyResources(Me, "$this")
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.CancelButton = Me.btnOK
+        Me.CancelButton = Me.btnCancel
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.RadioButton2)

@@ -52,6 +52,7 @@ Partial Public Class frmChangeLang
             InitializeComponent()
         Catch ex As Exception
             MsgBox("Fehler: " + myProcedure + ex.GetType.Name + " / " + ex.Message)
+            Throw
         End Try
     End Sub
 

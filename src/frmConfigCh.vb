@@ -43,9 +43,9 @@ Public Class frmConfigCh
                     End If
                     If ctl.Name = auswahlname And (ModLA.interprArr(currentInterprIndex).par(j).type = 2 Or ModLA.interprArr(currentInterprIndex).par(j).type = 3) Then
                         channelCombo = ctl
-                        ' SelectedItem is Nothing when no entry is selected, and ToString then
-                        ' throws. There is no Catch in this handler.
-                        If selInterpreter(currentChannel).selText(j) <> channelCombo.SelectedItem.ToString Then
+                        ' SelectedItem is Nothing when no entry is selected; Convert.ToString
+                        ' gives "" then.
+                        If selInterpreter(currentChannel).selText(j) <> Convert.ToString(channelCombo.SelectedItem) Then
                             interprChanged = True
                         End If
                         If selInterpreter(currentChannel).selTextNo(j) <> channelCombo.SelectedIndex Then
@@ -136,15 +136,19 @@ Public Class frmConfigCh
                 For Each ctl In TableLayoutPanel1.Controls
                     If ctl.Name = channelname And (ModLA.interprArr(currentInterprIndex).par(j).type = 1 Or ModLA.interprArr(currentInterprIndex).par(j).type = 3) Then
                         channelCombo = ctl
-                        ' Every combo of a type 1 to 3 parameter needs a selected entry. With
-                        ' none, SelectedItem is Nothing and ToString throws.
-                        selInterpreter(currentChannel).selChannel(j) = channelCombo.SelectedItem.ToString
-                        selInterpreter(currentChannel).selChannelNo(j) = channelCombo.SelectedIndex
+                        ' A combo without a selected entry keeps the stored choice; SelectedItem is
+                        ' Nothing then.
+                        If channelCombo.SelectedIndex >= 0 Then
+                            selInterpreter(currentChannel).selChannel(j) = channelCombo.SelectedItem.ToString
+                            selInterpreter(currentChannel).selChannelNo(j) = channelCombo.SelectedIndex
+                        End If
                     End If
                     If ctl.Name = auswahlname And (ModLA.interprArr(currentInterprIndex).par(j).type = 2 Or ModLA.interprArr(currentInterprIndex).par(j).type = 3) Then
                         channelCombo = ctl
-                        selInterpreter(currentChannel).selText(j) = channelCombo.SelectedItem.ToString
-                        selInterpreter(currentChannel).selTextNo(j) = channelCombo.SelectedIndex
+                        If channelCombo.SelectedIndex >= 0 Then
+                            selInterpreter(currentChannel).selText(j) = channelCombo.SelectedItem.ToString
+                            selInterpreter(currentChannel).selTextNo(j) = channelCombo.SelectedIndex
+                        End If
                     End If
                     If ctl.Name = textboxname And ModLA.interprArr(currentInterprIndex).par(j).type = 4 Then
                         nameBox = ctl
@@ -188,6 +192,7 @@ Public Class frmConfigCh
     ''' </summary>
     Friend Function restartInterpreter() As Integer
         Dim ErrCode As Integer = 0
+        Dim res As Integer
         Dim i As Integer
 
         LAexpdll.LA_EXP_startNew()
@@ -197,14 +202,17 @@ Public Class frmConfigCh
                     ' Without an interpreter object the lines are skipped, but interpreterData
                     ' still runs.
                     If frmAssignment2.myInterpreter IsNot Nothing Then
-                        ErrCode = frmAssignment2.myInterpreter.setInterpreterNames(i)
-                        ErrCode = frmAssignment2.myInterpreter.setInterpreterConfiguration(i)
+                        res = frmAssignment2.myInterpreter.setInterpreterNames(i)
+                        If ErrCode = 0 Then ErrCode = res
+                        res = frmAssignment2.myInterpreter.setInterpreterConfiguration(i)
+                        If ErrCode = 0 Then ErrCode = res
                     End If
                 End If
             End If
         Next
-        ' Only this result is returned; the codes from the loop above are overwritten.
-        ErrCode = frmLA.myLA.interpreterData()
+        ' interpreterData runs in any case; the first failing code is returned.
+        res = frmLA.myLA.interpreterData()
+        If ErrCode = 0 Then ErrCode = res
 
         Return ErrCode
     End Function
@@ -614,14 +622,15 @@ Public Class frmConfigCh
         btnCancel.Enabled = False
     End Sub
     ''' <summary>
-    ''' Accepts only text that parses as Int32, for example "-12" or "2147483647". Empty text, "1.5"
-    ''' or "2147483648" shows the error and becomes "0". Setting "0" fires this handler again, and
-    ''' that value then passes.
+    ''' Accepts only text that parses as Int32, for example "-12" or "2147483647". Empty text and a
+    ''' lone "-" pass while the number is typed. "1.5" or "2147483648" shows the error and becomes
+    ''' "0". Setting "0" fires this handler again, and that value then passes.
     ''' </summary>
     Private Sub txtBox_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtBox9.TextChanged, txtBox8.TextChanged, txtBox7.TextChanged, txtBox6.TextChanged, txtBox5.TextChanged, txtBox4.TextChanged, txtBox3.TextChanged, txtBox2.TextChanged, txtBox1.TextChanged, txtBox0.TextChanged
         Dim box As TextBox = CType(sender, TextBox)
         Dim result As Integer
         Dim retBool As Boolean
+        If box.Text = "" Or box.Text = "-" Then Exit Sub
         retBool = Integer.TryParse(box.Text, result)
         If retBool = True Then
             Try

@@ -24,17 +24,17 @@ Partial Public Class frmLA
         ' actually read are not checked here.
         If myConfFile <> "" And My.Computer.FileSystem.FileExists(myConfFile) Then
 
-            ' The name is cut at the first ".la" in the whole path, e.g. C:\Tool\Default.la
+            ' The name is cut at the last ".la" in the whole path, e.g. C:\Tool\Default.la
             ' becomes C:\Tool\Default.conf. The ".conf" name is then cut again to build the .xsd
             ' and .xml names.
-            myConfFile = myConfFile.Substring(0, myConfFile.IndexOf(".la")) & ".conf"
+            myConfFile = myConfFile.Substring(0, myConfFile.LastIndexOf(".la")) & ".conf"
 
             ' SyncLock throws ArgumentNullException when myLA is Nothing, so myLA must be set
             ' before this menu is used.
             SyncLock myLA
 
-                myDSconfName = myConfFile.Substring(0, myConfFile.IndexOf(".conf")) & ".xsd"
-                myDSconfdata = myConfFile.Substring(0, myConfFile.IndexOf(".conf")) & ".xml"
+                myDSconfName = myConfFile.Substring(0, myConfFile.LastIndexOf(".conf")) & ".xsd"
+                myDSconfdata = myConfFile.Substring(0, myConfFile.LastIndexOf(".conf")) & ".xml"
                 myErr = OpenConfigDS(myDSconfName, myDSconfdata, LA.myLAConf, LA.myHWInfo, oldScrollValue)
                 If myErr <> 0 Then
                     ' The code returned by OpenConfigDS is replaced by 751, so ErrHandler never
@@ -262,12 +262,12 @@ Partial Public Class frmLA
 
                         ' Same cut as for the default file, e.g. Run.la becomes Run.conf, then
                         ' Run.xsd and Run.xml.
-                        myConfFileName = myFileName.Substring(0, myFileName.IndexOf(".la")) & ".conf"
+                        myConfFileName = myFileName.Substring(0, myFileName.LastIndexOf(".la")) & ".conf"
 
                         SyncLock myLA
 
-                            myDSconfName = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xsd"
-                            myDSconfdata = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xml"
+                            myDSconfName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
+                            myDSconfdata = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
                             myErr = OpenConfigDS(myDSconfName, myDSconfdata, LA.myLAConf, LA.myHWInfo, oldScrollValue)
 
                         End SyncLock
@@ -292,11 +292,11 @@ Partial Public Class frmLA
                                 ErrHandler(myErr, myErrFunc, False)
                             End If
 
-                            ' myErr is overwritten here and again on the next line. From this
-                            ' point the trigger copy at the end depends only on the
-                            ' restartInterpreter result, not on OpenFile.
-                            myErr = myLA.interpreterData()
-                            myErr = frmConfigCh.restartInterpreter()
+                            ' Each step runs only after the one before succeeded, so the trigger
+                            ' copy at the end needs OpenFile, interpreterData and
+                            ' restartInterpreter to succeed.
+                            If myErr = 0 Then myErr = myLA.interpreterData()
+                            If myErr = 0 Then myErr = frmConfigCh.restartInterpreter()
 
                             HScrollBar1.Value = oldScrollValue
 
@@ -384,6 +384,7 @@ Partial Public Class frmLA
 
         Dim myErrFunc As String = "frmLA: miSave_Click "
         Dim myErr As Integer
+        Dim dataErr As Integer                              ' result of the data file save
         Dim myDSconfdata As String                          ' data file with typed dataset 
         Dim myDSconfName As String
 
@@ -405,24 +406,25 @@ Partial Public Class frmLA
                 myErr = 770
                 ErrHandler(myErr, myErrFunc, False)
             End If
+            dataErr = myErr
 
             SyncLock myLA
 
                 ' Uses the configuration name kept from the last open or save, not one built from
                 ' myFileName.
-                myDSconfName = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xsd"
-                myDSconfdata = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xml"
+                myDSconfName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
+                myDSconfdata = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
 
                 myErr = SaveConfigDS(myDSconfName, myDSconfdata, LA.myLAConf, LA.myHWInfo)
 
             End SyncLock
 
-            ' isSaved depends on the configuration save alone. A failed SaveFile is reported as
-            ' 770 above but does not stop this.
+            ' isSaved needs both the data file and the configuration saved. A failed SaveFile is
+            ' reported as 770 above and does not stop the configuration save.
             If myErr <> 0 Then
                 myErr = 771
                 ErrHandler(myErr, myErrFunc, False)
-            Else
+            ElseIf dataErr = 0 Then
                 isSaved = True
             End If
 
@@ -455,13 +457,14 @@ Partial Public Class frmLA
                                 myErr = 772
                                 ErrHandler(myErr, myErrFunc, False)
                             End If
+                            dataErr = myErr
 
-                            myConfFileName = myFileName.Substring(0, myFileName.IndexOf(".la")) & ".conf"
+                            myConfFileName = myFileName.Substring(0, myFileName.LastIndexOf(".la")) & ".conf"
 
                             SyncLock myLA
 
-                                myDSconfName = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xsd"
-                                myDSconfdata = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xml"
+                                myDSconfName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
+                                myDSconfdata = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
 
                                 myErr = SaveConfigDS(myDSconfName, myDSconfdata, LA.myLAConf, LA.myHWInfo)
 
@@ -470,7 +473,7 @@ Partial Public Class frmLA
                             If myErr <> 0 Then
                                 myErr = 773
                                 ErrHandler(myErr, myErrFunc, False)
-                            Else
+                            ElseIf dataErr = 0 Then
                                 isSaved = True
                             End If
 
@@ -494,6 +497,7 @@ Partial Public Class frmLA
 
         Dim myErrFunc As String = "frmLA: miSaveAs_Click "
         Dim myErr As Integer
+        Dim dataErr As Integer                              ' result of the data file save
         Dim myDSconfdata As String = ""                     ' data file with typed dataset 
         Dim myDSconfName As String = ""
 
@@ -525,15 +529,16 @@ Partial Public Class frmLA
                             myErr = 780
                             ErrHandler(myErr, myErrFunc, False)
                         End If
+                        dataErr = myErr
 
                         ' The configuration is stored beside the data file under the same base
                         ' name.
-                        myConfFileName = myFileName.Substring(0, myFileName.IndexOf(".la")) & ".conf"
+                        myConfFileName = myFileName.Substring(0, myFileName.LastIndexOf(".la")) & ".conf"
 
                         SyncLock myLA
 
-                            myDSconfName = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xsd"
-                            myDSconfdata = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xml"
+                            myDSconfName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
+                            myDSconfdata = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
 
                             myErr = SaveConfigDS(myDSconfName, myDSconfdata, LA.myLAConf, LA.myHWInfo)
 
@@ -543,7 +548,7 @@ Partial Public Class frmLA
                             myErr = 781
                             ErrHandler(myErr, myErrFunc, False)
 
-                        Else
+                        ElseIf dataErr = 0 Then
                             isSaved = True
                         End If
 
@@ -592,10 +597,10 @@ Partial Public Class frmLA
 
                         If myErr <> 0 Then
                             ' Reuses code 780, which Save As also uses for a failed data save.
+                            ' The export saves neither the data file nor the configuration, so
+                            ' isSaved stays as it is.
                             myErr = 780
                             ErrHandler(myErr, myErrFunc, False)
-                        Else
-                            isSaved = True
                         End If
 
                     End If

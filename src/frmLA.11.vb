@@ -27,16 +27,16 @@ Partial Public Class frmLA
                                 'Retrieve devices available and groups
                                 erg1 = myLA.refreshDevices(False)
                                 myFileName = .FileName
-                                ' The name is cut at the first ".la" in the full path, so
+                                ' The name is cut at the last ".la" in the full path, so
                                 ' "cap\run1.la" gives "cap\run1.conf".
-                                myConfFileName = myFileName.Substring(0, myFileName.IndexOf(".la")) + ".conf"
+                                myConfFileName = myFileName.Substring(0, myFileName.LastIndexOf(".la")) + ".conf"
                                 'open configuration
                                 SyncLock myLA
                                     ' The .conf name only serves as a base: "run1.conf" yields the
                                     ' schema "run1.xsd" and the data "run1.xml" passed to
                                     ' OpenConfigDS.
-                                    myTestFile = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) + ".xsd"
-                                    myFile = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) + ".xml"
+                                    myTestFile = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) + ".xsd"
+                                    myFile = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) + ".xml"
                                     erg = OpenConfigDS(myTestFile, myFile, LA.myLAConf, LA.myHWInfo, oldScrollValue)
                                 End SyncLock
                                 ' Any nonzero result is reported as 801 and keeps erg nonzero, so
@@ -53,10 +53,10 @@ Partial Public Class frmLA
                                         ErrHandler(erg, retError, False, "")
                                     End If
                                     'import raw data and analog/digi-subsystem
-                                    erg = myLA.interpreterData()
+                                    If erg = 0 Then erg = myLA.interpreterData()
 
                                     'initialize data for digi
-                                    erg = frmConfigCh.restartInterpreter()
+                                    If erg = 0 Then erg = frmConfigCh.restartInterpreter()
                                     ' The scroll position is restored before refreshData, which is
                                     ' passed HScrollBar1.Value. A value outside Minimum..Maximum
                                     ' throws and ends up in the Catch below.
@@ -78,8 +78,8 @@ Partial Public Class frmLA
             End Try
         End With
         ' erg starts at -1, so Cancel, a failed configuration (801) or an early exception leaves
-        ' the trigger tables untouched. After a load, erg here holds the result of
-        ' restartInterpreter, and earlier codes such as 800 are overwritten.
+        ' the trigger tables untouched. After a load, erg here is 0 only when the data file,
+        ' interpreterData and restartInterpreter all succeeded; a failed load keeps 800.
         If erg = 0 Then
             SyncLock myLA
                 Try

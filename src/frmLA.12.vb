@@ -12,6 +12,7 @@ Partial Public Class frmLA
     Private Sub tsbSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSave.Click
         Dim procName As String = "frmLA: tsbSave_Click "
         Dim fehler As Integer
+        Dim dataErr As Integer                              ' result of the data file save
         Dim conf As String
         Dim xml As String
         Dim fInfo As System.IO.FileInfo
@@ -27,24 +28,25 @@ Partial Public Class frmLA
                 End If
             End If
             ' A failed data save is reported but does not stop the configuration save. isSaved
-            ' depends only on the result of SaveConfigDS.
+            ' needs both saves to succeed.
             fehler = SaveFile(myFileName)
             If fehler <> 0 Then
                 fehler = 940
                 ErrHandler(fehler, procName, False, "")
             End If
+            dataErr = fehler
             'conf
             SyncLock myLA
                 ' myConfFileName must contain ".conf", or Substring(0, -1) throws and nothing here
                 ' catches it. "C:\data\run.conf" gives "C:\data\run.xsd" and "C:\data\run.xml".
-                conf = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xsd"
-                xml = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xml"
+                conf = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
+                xml = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
                 fehler = SaveConfigDS(conf, xml, myLA.myLAConf, myLA.myHWInfo)
             End SyncLock
             If fehler <> 0 Then
                 fehler = 941
                 ErrHandler(fehler, procName, False, "")
-            Else
+            ElseIf dataErr = 0 Then
                 basics.isSaved = True
             End If
         Else
@@ -69,17 +71,18 @@ Partial Public Class frmLA
                                 fehler = 942
                                 ErrHandler(fehler, procName, False, "")
                             End If
+                            dataErr = fehler
                             'conf
-                            myConfFileName = myFileName.Substring(0, myFileName.IndexOf(".la")) & ".conf"
+                            myConfFileName = myFileName.Substring(0, myFileName.LastIndexOf(".la")) & ".conf"
                             SyncLock myLA
-                                conf = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xsd"
-                                xml = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xml"
+                                conf = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
+                                xml = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
                                 fehler = SaveConfigDS(conf, xml, myLA.myLAConf, myLA.myHWInfo)
                             End SyncLock
                             If fehler <> 0 Then
                                 fehler = 943
                                 ErrHandler(fehler, procName, False, "")
-                            Else
+                            ElseIf dataErr = 0 Then
                                 basics.isSaved = True
                             End If
                         End If
@@ -254,11 +257,15 @@ Partial Public Class frmLA
         If myDR = Windows.Forms.DialogResult.OK Then
             If myInputLang <> myLanguage Then
                 ' The chosen language is stored in LANG.txt in the program folder, overwriting the
-                ' file. fehler stays 0 here; WriteAllText reports failure by throwing.
+                ' file. WriteAllText reports failure by throwing, which sets fehler.
                 strFile = Application.StartupPath & "\LANG.txt"
                 If strFile <> "" Then
                     fehler = 0
-                    My.Computer.FileSystem.WriteAllText(strFile, myLanguage, False)
+                    Try
+                        My.Computer.FileSystem.WriteAllText(strFile, myLanguage, False)
+                    Catch expt As Exception
+                        fehler = 1010
+                    End Try
                     If fehler <> 0 Then
                         fehler = 1010
                         ErrHandler(fehler, procName, False, "")
@@ -472,7 +479,7 @@ Partial Public Class frmLA
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim procName As String = "frmLA: PrintDocument1_PrintPage"
-        Dim oldColor As String = ""
+        Dim oldColor As String = myColour
         Dim pBig As Graphics
         Dim pFont As Font   'System.Drawing.Font
         Dim j As Integer
@@ -565,6 +572,7 @@ Partial Public Class frmLA
         e.HasMorePages = False
 
         myColour = oldColor
+        pFont.Dispose()
 
     End Sub
 #End Region
@@ -590,9 +598,10 @@ Partial Public Class frmLA
             Dim result As Integer = -1
             result = myLA.open()
             ' Exits only when open fails and devArr(0).value is nonzero; And evaluates both sides.
-            ' Application.Exit returns to this method, so the rest of the handler still runs.
+            ' Application.Exit returns to this method, so the handler returns as well.
             If result <> 0 And devArr(0).value <> 0 Then
                 Application.Exit()
+                Exit Sub
             End If
 
             result = -1
@@ -632,10 +641,11 @@ Partial Public Class frmLA
                 For i = 0 To mR - 1
                     timArr(i).str = ""
                     result = myLA.getParams(0, 1, i, s, 100)
-                    If Not IsNumeric(result) Then
+                    If result <= 0 Then
                         result = 573
                         ErrHandler(result, procName, False, "")
                         Application.Exit()
+                        Exit Sub
                     End If
                     timArr(i).sc = result
                     ' s is a buffer ending in Chr(0); only the text before it is the rate label.
@@ -647,6 +657,7 @@ Partial Public Class frmLA
                         result = 574
                         ErrHandler(result, procName, False, "")
                         Application.Exit()
+                        Exit Sub
                     End If
 
                     ' / divides in floating point, so an sc of 4 gives 0.25 before it is stored in

@@ -46,6 +46,7 @@ Partial Public Class frmLA
         ' devArr(0).value zero an open failure is tolerated.
         If myReturn <> 0 And devArr(0).value <> 0 Then
             Application.Exit()
+            Return
         End If
 
         ToolStripLabel2.Text = My.Resources.LAStrings.strClock
@@ -86,10 +87,11 @@ Partial Public Class frmLA
                 timArr(i).str = ""
                 ' Returns the value stored as sc for entry i and fills s with its label text.
                 myReturn = myLA.getParams(1, 1, i, s, 100)
-                If Not IsNumeric(myReturn) Then
+                If myReturn <= 0 Then
                     myReturn = 573
                     ErrHandler(myReturn, myFunct, False, "")
                     Application.Exit()
+                    Return
                 End If
                 timArr(i).sc = myReturn
                 ' The label ends at the first null char. A missing terminator (-1) or an empty
@@ -101,6 +103,7 @@ Partial Public Class frmLA
                     myReturn = 574
                     ErrHandler(myReturn, myFunct, False, "")
                     Application.Exit()
+                    Return
                 End If
                 ' freq 1 marks a loaded slot, while cleared slots keep 0.
                 timArr(i).freq = 1
@@ -384,6 +387,7 @@ Partial Public Class frmLA
 
                 ElseIf (myBegin + myLen) > LA.tMax And myBegin < LA.tMax Then 'ende nach fenster und start vor fensterende
                     myNewLen = LA.tMax - myBegin
+                    myBegin = myBegin - LA.tMin
 
                 ElseIf myBegin * myZoom > LA.tMax Then 'start nach fensterende
                     myNewLen = 0
@@ -399,6 +403,7 @@ Partial Public Class frmLA
 
                 ElseIf (myBegin + myLen) > LA.tMax And myBegin < LA.tMax Then 'ende nach fenster und start vor fensterende
                     myNewLen = LA.tMax - myBegin
+                    myBegin = myBegin - LA.tMin
 
                 ElseIf myBegin > LA.tMax Then 'start nach fensterende
                     myNewLen = 0
@@ -415,11 +420,11 @@ Partial Public Class frmLA
                 ' lines, otherwise with "0".
                 For j = mySample To (myBegin - 1)
                     If lines(myLineDGV - 1).special Then
-                        If j < dgvChannels.Rows.Count - 1 Then
+                        If j <= dgvChannels.Rows.Count - 1 Then
                             dgvChannels.Rows(j).Cells(myLineDGV).Value = "INV"
                         End If
                     Else
-                        If j < dgvChannels.Rows.Count - 1 Then
+                        If j <= dgvChannels.Rows.Count - 1 Then
                             dgvChannels.Rows(j).Cells(myLineDGV).Value = "0"
                         End If
                     End If
@@ -435,7 +440,7 @@ Partial Public Class frmLA
 
                 For j = myBegin To myNewLen
                     If Not b(myLineDGV) Then
-                        If j < dgvChannels.Rows.Count - 1 Then dgvChannels.Rows(j).Cells(myLineDGV).Value = mystr
+                        If j <= dgvChannels.Rows.Count - 1 Then dgvChannels.Rows(j).Cells(myLineDGV).Value = mystr
                     End If
                 Next
             Catch ex As Exception

@@ -126,7 +126,7 @@ Partial Class frmLA
         'TableLayoutPanel1
         '
         resources.ApplyResources(Me.TableLayoutPanel1, "TableLayoutPanel1")
-        Me.TableLayoutPanel1.Controls.Add(Me.pbTR2_35, 0, 35)
+        Me.TableLayoutPanel1.Controls.Add(Me.pbTR2_35, 1, 35)
         Me.TableLayoutPanel1.Controls.Add(Me.pbTR1_35, 0, 35)
         Me.TableLayoutPanel1.Controls.Add(Me.pbTR2_3, 1, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.pbTR1_3, 0, 3)

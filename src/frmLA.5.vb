@@ -440,6 +440,7 @@ Partial Public Class frmLA
         Catch ex As Exception
             MsgBox("Fehler: " & msg & ex.GetType().Name & " / " & ex.Message)
         End Try
+        ch.Dispose()
 
         Try
 
@@ -594,6 +595,7 @@ Partial Public Class frmLA
                                                 myPen.Width = "7"
                                                 gr.DrawLine(myPen, pstart, py - 3, pstart + len, py - 3)
                                                 'hellere Linie (light color 0.3-0.4)
+                                                myPen.Dispose()
                                                 myPen = New System.Drawing.Pen(ModLA.myLightPen(iChannel).Color)
                                                 myPen.Width = "6"
                                                 gr.DrawLine(myPen, pstart, py + 4, pstart + len, py + 4)
@@ -605,6 +607,7 @@ Partial Public Class frmLA
                                                 myPen.Width = "6"
                                                 gr.DrawLine(myPen, pstart, py + 4, pstart + len, py + 4)
                                                 'hellere Linie (light color 0.3-0.4)
+                                                myPen.Dispose()
                                                 myPen = New System.Drawing.Pen(ModLA.myLightPen(iChannel).Color)
                                                 myPen.Width = "7"
                                                 gr.DrawLine(myPen, pstart, py - 3, pstart + len, py - 3)
@@ -617,6 +620,7 @@ Partial Public Class frmLA
                                                 err_nr = 523
                                                 ErrHandler(err_nr, msg, False, "")
                                         End Select
+                                        myPen.Dispose()
 
                                     End If 'py + 6
 

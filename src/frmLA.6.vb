@@ -93,7 +93,7 @@ Partial Public Class frmLA
                             If curAliasCh <= noOfChannelsDefault AndAlso ((lines(linesCtr).special Or lines(linesCtr).multi) And lines(linesCtr).connected) Then
                                 yCh = 30 + (linesCtr - j) * 20
                                 If yCh + 6 < HScrollBar1.Top + HScrollBar1.Height - Panel0.Top - 20 Then
-                                    If lines(linesCtr).special Then
+                                    If lines(linesCtr).special Or lines(linesCtr).multi Then
                                         curColour = Color.FromArgb(LA.ipInfo(i).ipColor)
                                         curPen = mySpecialPen(LA.ipInfo(i).ipColor)
                                     End If
@@ -124,10 +124,10 @@ Partial Public Class frmLA
                                         ElseIf curStart * myZoom >= LA.tMin And (curStart + curLength) * myZoom < LA.tMax Then
                                             curLengthToDraw = CLng(curLength * myZoom)
                                             curStart = CLng((curStart - LA.tMin) * myZoom)
-                                        ElseIf (curStart + curLength) * myZoom > LA.tMax And curStart * myZoom < LA.tMax Then
+                                        ElseIf (curStart + curLength) * myZoom >= LA.tMax And curStart * myZoom < LA.tMax Then
                                             curLengthToDraw = CLng((LA.tMax - curStart) * myZoom)
                                             curStart = CLng((curStart - LA.tMin) * myZoom)
-                                        ElseIf curStart * myZoom > LA.tMax Then
+                                        ElseIf curStart * myZoom >= LA.tMax Then
                                             curLengthToDraw = 0
                                             curStart = CLng(LA.tMax * myZoom)
                                         End If
@@ -143,10 +143,10 @@ Partial Public Class frmLA
                                         ElseIf curStart >= LA.tMin And curStart + curLength < LA.tMax Then
                                             curLengthToDraw = CLng(curLength * myZoom)
                                             curStart = CLng((curStart - LA.tMin) * myZoom)
-                                        ElseIf curStart + curLength > LA.tMax And curStart < LA.tMax Then
+                                        ElseIf curStart + curLength >= LA.tMax And curStart < LA.tMax Then
                                             curLengthToDraw = CLng((LA.tMax - curStart) * myZoom)
                                             curStart = CLng((curStart - LA.tMin) * myZoom)
-                                        ElseIf curStart > LA.tMax Then
+                                        ElseIf curStart >= LA.tMax Then
                                             curLengthToDraw = 0
                                             curStart = CLng(LA.tMax * myZoom)
                                         End If
@@ -272,6 +272,8 @@ Partial Public Class frmLA
         End Try
 
         frmLADurTime = Now.Subtract(frmLAStartTime)
+        myFont.Dispose()
+        amber.Dispose()
     End Sub
 #End Region
 
@@ -516,26 +518,29 @@ Partial Public Class frmLA
             If myDialog = vbYes Then
                 If myFileName <> "" Then
 
-                    ' A failed data save is only reported. The configuration save still runs and
-                    ' alone decides isSaved.
+                    ' A failed data or configuration save is reported and keeps the form open with
+                    ' the data unsaved.
                     myDialog = SaveFile(myFileName)
                     If myDialog <> 0 Then
                         myError = 560
                         ErrHandler(myError, fctName, False, "")
+                        e.Cancel = True
+                        Exit Sub
                     End If
 
                     SyncLock myLA
-                        ' myConfFileName must contain ".conf". Both names are cut at its first
+                        ' myConfFileName must contain ".conf". Both names are cut at its last
                         ' occurrence, so "run.conf" gives "run.xsd" and "run.xml". Without
-                        ' ".conf", IndexOf returns -1 and Substring throws.
-                        confName = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xsd"
-                        schemaName = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xml"
+                        ' ".conf", LastIndexOf returns -1 and Substring throws.
+                        confName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
+                        schemaName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
 
                         myDialog = SaveConfigDS(confName, schemaName, LA.myLAConf, LA.myHWInfo)
 
                         If myDialog <> 0 Then
                             myError = 561
                             ErrHandler(myError, fctName, False, "")
+                            e.Cancel = True
                             Exit Sub
                         Else
                             isSaved = True
@@ -558,20 +563,23 @@ Partial Public Class frmLA
                                     If myDialog <> 0 Then
                                         myError = 562
                                         ErrHandler(myError, fctName, False, "")
+                                        e.Cancel = True
+                                        Exit Sub
                                     End If
 
-                                    ' The configuration name is cut at the first ".la" anywhere in
-                                    ' the path. Example: "run.la" gives "run.conf".
-                                    myConfFileName = myFileName.Substring(0, myFileName.IndexOf(".la")) & ".conf"
+                                    ' The configuration name is cut at the last ".la" in the path.
+                                    ' Example: "run.la" gives "run.conf".
+                                    myConfFileName = myFileName.Substring(0, myFileName.LastIndexOf(".la")) & ".conf"
 
                                     SyncLock myLA
-                                        confName = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xsd"
-                                        schemaName = myConfFileName.Substring(0, myConfFileName.IndexOf(".conf")) & ".xml"
+                                        confName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
+                                        schemaName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
 
                                         myDialog = SaveConfigDS(confName, schemaName, LA.myLAConf, LA.myHWInfo)
                                         If myDialog <> 0 Then
                                             myError = 563
                                             ErrHandler(myError, fctName, False, "")
+                                            e.Cancel = True
                                             Exit Sub
                                         Else
                                             isSaved = True

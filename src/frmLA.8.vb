@@ -208,6 +208,7 @@ Partial Public Class frmLA
             Err_No = 570
             Call ErrHandler(Err_No, errmsg, False, "")
             Application.Exit()
+            Exit Sub
         Else
             ModLA.dllVersion = Err_No.ToString
             ' XXXXXXXXXXXXXXXXXXXX Laden Defaultprojeckt ab HIER XXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXXX
@@ -281,7 +282,7 @@ Partial Public Class frmLA
                             ' This call returns the rate's scale value and fills paramInfo with
                             ' its name, ended by a NUL character.
                             Err_No = myLA.getParams(0, 1, i, paramInfo, 100)   'Device/Parameter infos
-                            If (IsNumeric(Err_No) = False) Then
+                            If (Err_No <= 0) Then
                                 Err_No = 573 ' "PROGRAMMIERFEHLER"
                                 Call ErrHandler(Err_No, errmsg, False, "")
                                 Application.Exit()
@@ -310,7 +311,7 @@ Partial Public Class frmLA
             Else   'Test
                 ' Test mode fills only timArr(1) and shows one fixed rate.
                 LA.myLAConf.sample_intern_extern = 0
-                timArr(1).freq = 0.0000000001
+                timArr(1).freq = 0.000000001
                 timArr(1).sc = 1000000000
                 timArr(1).str = "1 GS/sec - 1ns"
                 tsbTime.Items.Add("1 GS/sec - 1 ns")
@@ -358,12 +359,12 @@ Partial Public Class frmLA
         s3 = Application.StartupPath & "\Default.la"
         If (s3 <> "") And (My.Computer.FileSystem.FileExists(s3) = True) Then ' File exists
             ' Derived names: "...\Default.la" gives "...\Default.conf", and then ".xsd" and ".xml"
-            ' beside it. IndexOf takes the first match, so a ".la" earlier in the startup path
-            ' cuts the name at that point.
-            s2 = s3.Substring(0, s3.IndexOf(".la")) & ".conf"
+            ' beside it. LastIndexOf takes the last match, so a ".la" earlier in the startup path
+            ' does not cut the name.
+            s2 = s3.Substring(0, s3.LastIndexOf(".la")) & ".conf"
             SyncLock (myLA)
-                s1 = s2.Substring(0, s2.IndexOf(".conf")) & ".xsd"
-                s3 = s2.Substring(0, s2.IndexOf(".conf")) & ".xml"
+                s1 = s2.Substring(0, s2.LastIndexOf(".conf")) & ".xsd"
+                s3 = s2.Substring(0, s2.LastIndexOf(".conf")) & ".xml"
                 ' A nonzero result is reported as error 751, but the rest of the project setup
                 ' still runs with whatever was loaded.
                 Err_Ret = OpenConfigDS(s1, s3, LA.myLAConf, LA.myHWInfo, ModLA.oldScrollValue)

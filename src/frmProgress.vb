@@ -198,10 +198,10 @@ Public Class frmProgress
                             End Select
 
                             inx = inx + 1
-                        Loop Until myStatus >= 0 Or inx = 2 Or myStatus = 2612 Or myStatus = 2613
+                        Loop Until (myStatus >= 0 And myStatus <> 2611) Or inx = 2 Or myStatus = 2612 Or myStatus = 2613
 
                     End If
-                    If status < 0 Then
+                    If sampleCount < 0 Then
                         e.Cancel = True
                         Exit Sub
                     Else
@@ -349,7 +349,7 @@ Public Class frmProgress
 
                             End Select
                             inx = inx + 1
-                        Loop Until status >= 0 Or inx = 2
+                        Loop Until status <> 2611 Or inx = 2
 
                         sts = "reading data READY            "
                         Me.lblMessage.Text = sts

@@ -34,12 +34,14 @@ Partial Module ModLA
         Catch ex As Exception
             SaveFileXML = 146
             MsgBox("Fehler: " & msgToUser & ex.GetType.Name & " / " & ex.Message)
+            fs_xsd.Close()
+            fs_xml.Close()
         End Try
     End Function
 
     ''' <summary>
-    ''' Returns 1 only when Excel cannot be started. Under On Error Resume Next, any later failing
-    ''' step is skipped and 0 is still returned.
+    ''' Returns 1 when Excel cannot be started or, under On Error Resume Next, when any later step
+    ''' failed; otherwise 0.
     ''' </summary>
     Friend Function SaveFileEXCEL(ByVal fn As String, ByVal chData As System.Data.DataTable) As Integer
         On Error Resume Next
@@ -94,7 +96,7 @@ Partial Module ModLA
             'Sichtbar machen
             myExcel.Visible = True
 
-            SaveFileEXCEL = 0
+            SaveFileEXCEL = If(Err.Number = 0, 0, 1)
         Else
             SaveFileEXCEL = 1
         End If
@@ -199,7 +201,8 @@ Partial Module ModLA
             fs.Flush()
             sw.Close()
             fs.Close()
-            SaveConfig = 0
+            ' A code 141 to 145 set by a section above stays.
+            If SaveConfig = -1 Then SaveConfig = 0
         Catch ex As Exception
             SaveConfig = 146
             MsgBox("Fehler: " & msgToUser & ex.GetType.Name & " / " & ex.Message)

@@ -64,6 +64,8 @@ Partial Module ModLA
         ' Liste der Kanal-Namen
         dtCVal1.Clear()
         dtCVal2.Clear()
+        dtAssignment.Clear()
+        dtselInterpreter.Clear()
 
 
         Try
@@ -79,6 +81,8 @@ Partial Module ModLA
             ' pushes the loaded values into the form controls.
             errNo = 151
             MsgBox("Fehler: " & myErrStr & ex.GetType.Name & " / " & ex.Message)
+            stream.Close()
+            streamX.Close()
         End Try
 
         ' From here on, the module tables refer to the tables inside dsConfig as read from the
@@ -258,9 +262,10 @@ Partial Module ModLA
 
                 ' myConfSC
                 If dr("dres1") IsNot DBNull.Value Then
-                    ' There is no else branch, so an empty dres1 or sres1 keeps the previous
-                    ' myConfSC and myConfSCStr instead of resetting them.
+                    ' An empty dres1 resets myConfSC, so the sample clock from timArr is used.
                     myConfSC = dr("dres1")
+                Else
+                    myConfSC = 0
                 End If
 
                 ' myConfSCStr

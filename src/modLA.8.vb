@@ -115,8 +115,8 @@ Module ModLA
             Next
             ' lesen aus Konfigurationsdatei
             If My.Computer.FileSystem.FileExists(sFile) Then
+                Dim strRead As System.IO.StreamReader = Nothing
                 Try
-                    Dim strRead As System.IO.StreamReader
                     Dim strLine As String
                     strRead = New System.IO.StreamReader(sFile, System.Text.Encoding.Default)
 
@@ -140,6 +140,7 @@ Module ModLA
                 Catch ex As Exception
                     MsgBox("Fehler: " & myProcStr & ex.GetType().Name & " / " & ex.Message)
                     ErrHandler(165, "modLA:Main", False, "")
+                    If strRead IsNot Nothing Then strRead.Close()
                 End Try
             End If
 
@@ -637,11 +638,12 @@ Module ModLA
 
             ' Create GUI
             Try
-                ' If Show throws, the error is reported and the message loop below still starts.
+                ' If Show throws, the error is reported and the program ends without a message loop.
                 frmLA.Show()
             Catch ex As Exception
                 MsgBox("Fehler: " & myProcStr & ex.GetType().Name & " / " & ex.Message)
                 ErrHandler(161, "modLA:Main", False, "")
+                Exit Sub
             End Try
 
             ' Run the message loop, now!

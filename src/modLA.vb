@@ -667,7 +667,7 @@ Partial Module ModLA
 
     ''' <summary>
     ''' Saves the captured buffer through the driver. It returns the driver code. If the call
-    ''' throws, a box is shown and 0 is returned.
+    ''' throws, a box is shown and 121 is returned.
     ''' </summary>
     Friend Function saveData(ByVal fn As String) As Integer
         Dim retVal As Integer = 0
@@ -676,6 +676,7 @@ Partial Module ModLA
             ' The driver receives the name together with its length in characters.
             retVal = LAdll.LA_SaveDataToDisk(fn, fn.Length)
         Catch myErr As Exception
+            retVal = 121
             MsgBox(atitle & ": " & myErr.GetType.Name & " / " & myErr.Message & "(0)")
         End Try
         saveData = retVal

@@ -21,7 +21,7 @@ Module modSingleInstance
         ' Try to find another process with the same name and a 
         ' different process ID.
         For Each nProcTemp In nProc
-            If (Not (nProcTemp.Id = nProcAkt.Id)) AndAlso (Assembly.GetExecutingAssembly().Location = nProcAkt.MainModule.FileName) Then
+            If (Not (nProcTemp.Id = nProcAkt.Id)) AndAlso (Assembly.GetExecutingAssembly().Location = nProcTemp.MainModule.FileName) Then
                 ' The other process is found.
                 Return nProcTemp
             End If

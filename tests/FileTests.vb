@@ -54,10 +54,43 @@ Public Class FileTests
         Open(Path.Combine(Dir, "c.la"))
         Assert.StartsWith("Error 761", Program.Messages.Last())
         Assert.Equal(b, Program.Buffer())
+        ' A folder whose name holds ".la" keeps the settings beside the data file.
+        Directory.CreateDirectory(Path.Combine(Dir, "d.la1"))
+        SaveAs(Path.Combine(Dir, "d.la1", "d.la"))
+        Assert.True(File.Exists(Path.Combine(Dir, "d.la1", "d.xml")))
+        Open(Path.Combine(Dir, "d.la1", "d.la"))
+        Assert.Equal(b, Program.Buffer())
         Program.Run(Sub()
                         Program.Window.tsbPreTrigger.SelectedIndex = 0
                         Program.Window.tsbTime.SelectedIndex = 0
                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Open_SettingsWithoutMeasuredClockOrCutShort()
+        Directory.CreateDirectory(Dir)
+        Dim fn As String = Path.Combine(Dir, "old.la"), xml As String = Path.Combine(Dir, "old.xml")
+        Program.Run(Sub() Program.Window.tsbTime.SelectedIndex = 4)
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+        SaveAs(fn)
+        Dim text As String = File.ReadAllText(xml)
+        Program.Run(Sub() Program.Window.tsbTime.SelectedIndex = 0)
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+        ' Settings of an older version, without the measured clock (dres1 of dtConfig): their own
+        ' clock is used, not the one of the capture before.
+        File.WriteAllText(xml, New Text.RegularExpressions.Regex("<dres1>[^<]*</dres1>").Replace(text, "", 1))
+        Open(fn)
+        Program.Run(Sub()
+                        Assert.Equal(4, Program.Window.tsbTime.SelectedIndex)
+                        Assert.Equal(ModLA.timArr(4).sc, Global.LA.LA.myLAConf.sample_clock)
+                        Assert.Equal("", Program.Window.tsbFreq.Text)
+                        Program.Window.tsbTime.SelectedIndex = 0
+                    End Sub)
+        ' Settings cut short after their first table are refused, and nothing of them is taken.
+        File.WriteAllText(xml, text.Substring(0, text.IndexOf("</dtConfig>") + 11))
+        Open(fn)
+        Assert.StartsWith("Error 761", Program.Messages.Last())
+        Assert.Equal(0, Program.Run(Function() Program.Window.tsbTime.SelectedIndex))
     End Sub
 
     <Fact>
@@ -102,6 +135,7 @@ Public Class FileTests
         Program.Capture(Function() Program.Window.tsbTriggerIgnore)
         Program.Post(Sub() Program.Window.miXLSToolStrip.PerformClick())
         Program.ChooseFile(Program.Window.SaveFileDialog1, fn)
+        Assert.False(Program.Run(Function() basics.isSaved))        ' the capture itself is not saved
         Dim grid = table()
         Assert.NotEqual(old, grid)
         Dim lines() As String = File.ReadAllLines(fn)
@@ -123,6 +157,22 @@ Public Class FileTests
             Program.Answer = DialogResult.OK
         End Try
         Assert.Equal(before + 1, Program.Messages.Count)
+        Assert.True(Program.Run(Function() Program.Window.Visible AndAlso Not basics.isSaved))
+        ' Yes, but the data file can't be written (a folder took its name): the window stays.
+        Directory.CreateDirectory(Dir)
+        Dim fn As String = Path.Combine(Dir, "gone.la")
+        SaveAs(fn)
+        File.Delete(fn)
+        Directory.CreateDirectory(fn)
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+        Program.Answer = DialogResult.Yes
+        Try
+            Program.Run(Sub() Program.Window.miExit.PerformClick())
+        Finally
+            Program.Answer = DialogResult.OK
+            Directory.Delete(fn)
+        End Try
+        Assert.StartsWith("Error 560", Program.Messages.Last())
         Assert.True(Program.Run(Function() Program.Window.Visible AndAlso Not basics.isSaved))
     End Sub
 End Class

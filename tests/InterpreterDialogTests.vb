@@ -37,7 +37,12 @@ Public Class InterpreterDialogTests
     Public Sub Assignment_ChannelToAnotherSignalAndBack()
         For Each signal In {9, 5}
             Dim dlg = OpenAssignment()
-            Program.Run(Sub() CType(dlg.TableLayoutPanel1.Controls("cboCh5"), ComboBox).SelectedIndex = signal)
+            Program.Run(Sub()
+                            Dim combo = CType(dlg.TableLayoutPanel1.Controls("cboCh5"), ComboBox)
+                            combo.SelectedIndex = 12
+                            combo.SelectedIndex = signal
+                            Assert.False(ModLA.assignment(5, 12))     ' only the last choice is marked
+                        End Sub)
             Close(dlg, Function() dlg.btnOK)
             Program.Run(Sub()
                             Assert.Equal(signal, ModLA.lines(5).signal)
@@ -70,6 +75,32 @@ Public Class InterpreterDialogTests
     End Sub
 
     <Fact>
+    Public Sub BusLineUncheckedAsSpecial_KeepsItsRecordsDrawn()
+        Dim before As Integer = Program.Messages.Count
+        Dim dlg = OpenAssignment()
+        SetSpecial(dlg, 20, Sub(cfg)
+                                cfg.cboType.SelectedIndex = 0        ' BUS parallel marks the line multi
+                                cfg.cboCh0.SelectedIndex = 0
+                                cfg.cboCh1.SelectedIndex = 7
+                                cfg.cboAuswahl2.SelectedIndex = 0
+                                cfg.cboAuswahl3.SelectedIndex = 0
+                            End Sub)
+        Close(dlg, Function() dlg.btnOK)
+        dlg = OpenAssignment()
+        Program.Run(Sub() CType(dlg.TableLayoutPanel1.Controls("cbS20"), CheckBox).Checked = False)
+        Close(dlg, Function() dlg.btnOK)
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+        Program.Run(Sub()
+                        Assert.True(ModLA.lines(20).multi AndAlso Not ModLA.lines(20).special)
+                        Assert.Contains(Dev.ipInfo.Take(CInt(Dev.anzIpInfo)), Function(r) r.ipChannel = 20)
+                        Program.Window.pbView.Refresh()
+                        ModLA.lines(20).multi = False
+                        Program.Forms.frmConfigCh.restartInterpreter()
+                    End Sub)
+        Assert.DoesNotContain(Program.Messages.Skip(before), Function(m) m.Contains("paintSpecial"))
+    End Sub
+
+    <Fact>
     Public Sub BusAndUart_SetInTheDialogs_DecodeDrawAndSurviveSaveOpen()
         Dim before As Integer = Program.Messages.Count
         Dim dir As String = Path.Combine(Path.GetTempPath(), "la_ip_" & Guid.NewGuid.ToString("N"))
@@ -87,6 +118,8 @@ Public Class InterpreterDialogTests
         SetSpecial(dlg, 21, Sub(cfg)
                                 cfg.cboType.SelectedIndex = 1        ' UART on CH9, no parity
                                 cfg.cboCh0.SelectedIndex = 9
+                                cfg.txtBox1.Text = ""                ' cleared and retyped: no error yet
+                                cfg.txtBox1.Text = "-"
                                 cfg.txtBox1.Text = "fast"            ' not a number: the default baud rate
                                 cfg.cboAuswahl2.SelectedIndex = 0
                             End Sub)
@@ -117,10 +150,18 @@ Public Class InterpreterDialogTests
         Assert.Equal(uart, Decoded(21))
         ' The text box refused "fast" (and the decoder took its default); no error otherwise.
         Dim said = Program.Messages.Skip(before).ToList()
-        Assert.Contains(Global.LA.My.Resources.LAStrings.strErr573, said)
+        Assert.Single(said, Global.LA.My.Resources.LAStrings.strErr573)
         Assert.DoesNotContain(said, Function(m) m.StartsWith("Error") OrElse m.StartsWith("Fehler"))
 
         dlg = OpenAssignment()
+        Close(dlg, Function() dlg.btnCancel)
+        ' Special again after the cancel: the parity list has no entry selected; OK keeps its choice.
+        dlg = OpenAssignment()
+        SetSpecial(dlg, 21, Sub(cfg)
+                                cfg.cboType.SelectedIndex = 1
+                                cfg.cboCh0.SelectedIndex = 9
+                            End Sub)
+        Assert.Equal("UART", Program.Run(Function() ModLA.lines(21).type))
         Close(dlg, Function() dlg.btnCancel)
         Program.Run(Sub()
                         Program.Forms.frmConfigCh.restartInterpreter()

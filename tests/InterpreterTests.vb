@@ -107,4 +107,34 @@ Public Class InterpreterTests
         Assert.True(window.Count < all.Count)
         Assert.All(window, Sub(r) Assert.True(r.nStart < tEnd AndAlso r.nStart + r.nLength > tMin))
     End Sub
+
+    <Fact>
+    Public Sub ListTab_ShowsTheDecodedValuesOfTheView()
+        ReadInterpreters()
+        Program.Run(Sub()
+                        Program.Window.tsbTime.SelectedIndex = 3
+                        SetInterpreter(21, 2, {9, 0, 0}, {0, 0, 0}, {"", "9600", ""})
+                    End Sub)
+        Program.Capture(Function() Program.Window.tsbTriggerIgnore)
+        Program.Run(Sub()
+                        Dim w = Program.Window
+                        w.HScrollBar1.Value = 3000                      ' the view starts past the capture's start
+                        Try
+                            w.TabControl1.SelectedTab = w.TabPage2
+                            Dim rows = w.dgvChannels.Rows
+                            ' Each record in the view, the one running past its end too, stands in the
+                            ' row of its first sample.
+                            Dim shown = Dev.ipInfo.Take(CInt(Dev.anzIpInfo)).Where(Function(r) r.ipChannel = 21 AndAlso r.nStart >= Dev.tMin).ToList()
+                            Assert.Contains(shown, Function(r) r.nStart + r.nLength > Dev.tMax)
+                            For Each r In shown
+                                Assert.Equal(r.ipValue, rows(CInt(r.nStart - Dev.tMin)).Cells(22).Value)
+                            Next
+                        Finally
+                            w.TabControl1.SelectedTab = w.TabPage1
+                            w.HScrollBar1.Value = 0
+                            w.tsbTime.SelectedIndex = 0
+                        End Try
+                    End Sub)
+        ClearInterpreter(21)
+    End Sub
 End Class

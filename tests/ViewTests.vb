@@ -88,8 +88,16 @@ Public Class ViewTests
             Dim said = choose(Function(d) d.btnOK)
             Assert.Equal("de", File.ReadAllText(langFile))
             Assert.Contains(Global.LA.My.Resources.LAStrings.strNote1012, said)
+            ' LANG.txt can't be written (a folder took its name): error 1010, and the program goes on.
+            Program.Run(Sub() ModLA.myLanguage = lang)
+            File.Delete(langFile)
+            Directory.CreateDirectory(langFile)
+            said = choose(Function(d) d.btnOK)
+            Assert.Contains(said, Function(m) m.StartsWith("Error 1010"))
+            Assert.DoesNotContain(Global.LA.My.Resources.LAStrings.strNote1012, said)
         Finally
             Program.Run(Sub() ModLA.myLanguage = lang)
+            If Directory.Exists(langFile) Then Directory.Delete(langFile)
             If had Then File.WriteAllText(langFile, text) Else File.Delete(langFile)
         End Try
     End Sub
