@@ -124,7 +124,7 @@ Public Class InterpreterTests
                             Dim rows = w.dgvChannels.Rows
                             ' Each record in the view, the one running past its end too, stands in the
                             ' row of its first sample.
-                            Dim shown = Dev.ipInfo.Take(CInt(Dev.anzIpInfo)).Where(Function(r) r.ipChannel = 21 AndAlso r.nStart >= Dev.tMin).ToList()
+                            Dim shown = Records(21).Where(Function(r) r.nStart >= Dev.tMin).ToList()
                             Assert.Contains(shown, Function(r) r.nStart + r.nLength > Dev.tMax)
                             For Each r In shown
                                 Assert.Equal(r.ipValue, rows(CInt(r.nStart - Dev.tMin)).Cells(22).Value)
