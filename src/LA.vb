@@ -1540,7 +1540,7 @@ Public Class LA
                         timArr(i).str = ""
                         res = getParams(1, 1, i, s, 100)
 
-                        If res <= 0 Then
+                        If res <= 0 Or (res >= 2610 And res <= 2613) Then
                             res = 573
                             ErrHandler(res, msg, False, "")
                             Application.Exit()
@@ -1600,7 +1600,7 @@ Public Class LA
                         res = getParams(0, 1, i, s, 100)
                         OutputDebugString("Parameter: " & i.ToString & "= " & s)
 
-                        If res <= 0 Then
+                        If res <= 0 Or (res >= 2610 And res <= 2613) Then
                             res = 573
                             ErrHandler(res, msg, False, "")
                             Application.Exit()

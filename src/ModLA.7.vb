@@ -23,10 +23,12 @@ Partial Module ModLA
         Dim dummyBool1 As Boolean
         Dim dummyBool2 As Boolean
 
-        ' Channels without a row in dtCVal1 or dtCVal2 end up with empty compare values.
+        ' Channels without a row in dtCVal1 or dtCVal2 end up with empty compare values, and
+        ' those without a row in dtAssignment or dtselInterpreter with the values of the start.
         For i = 0 To maxChannels
             cval1(i) = ""
             cval2(i) = ""
+            resetSelection(i)
         Next
 
         ' ReadXml adds rows to the tables it finds rather than replacing them, so the tables are
@@ -683,5 +685,22 @@ Partial Module ModLA
         ' 0 means every step succeeded; otherwise this is the last error code set above.
         OpenCurrentConfigDS = r
     End Function
+
+    ''' <summary>Gives channel i the assignment and interpreter selection of the start.</summary>
+    Private Sub resetSelection(ByVal i As Integer)
+        For j As Integer = 0 To maxChannels
+            assignment(i, j) = (i = j)
+        Next
+        selInterpreter(i).selName = ""
+        selInterpreter(i).selNo = 0
+        selInterpreter(i).selIndex = -1
+        For j As Integer = 0 To 9
+            selInterpreter(i).selChannel(j) = channelList(0)
+            selInterpreter(i).selChannelNo(j) = 0
+            selInterpreter(i).selText(j) = ""
+            selInterpreter(i).selTextNo(j) = 0
+            selInterpreter(i).selFreitext(j) = ""
+        Next
+    End Sub
 
 End Module

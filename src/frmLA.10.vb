@@ -297,6 +297,8 @@ Partial Public Class frmLA
                             ' restartInterpreter to succeed.
                             If myErr = 0 Then myErr = myLA.interpreterData()
                             If myErr = 0 Then myErr = frmConfigCh.restartInterpreter()
+                            ' A failed interpreter step is reported as the load is (760 already was).
+                            If myErr <> 0 And myErr <> 760 Then ErrHandler(myErr, myErrFunc, False)
 
                             HScrollBar1.Value = oldScrollValue
 

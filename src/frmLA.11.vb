@@ -57,6 +57,8 @@ Partial Public Class frmLA
 
                                     'initialize data for digi
                                     If erg = 0 Then erg = frmConfigCh.restartInterpreter()
+                                    ' A failed interpreter step is reported as the load is (800 already was).
+                                    If erg <> 0 And erg <> 800 Then ErrHandler(erg, retError, False, "")
                                     ' The scroll position is restored before refreshData, which is
                                     ' passed HScrollBar1.Value. A value outside Minimum..Maximum
                                     ' throws and ends up in the Catch below.

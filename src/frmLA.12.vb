@@ -641,7 +641,7 @@ Partial Public Class frmLA
                 For i = 0 To mR - 1
                     timArr(i).str = ""
                     result = myLA.getParams(0, 1, i, s, 100)
-                    If result <= 0 Then
+                    If result <= 0 Or (result >= 2610 And result <= 2613) Then
                         result = 573
                         ErrHandler(result, procName, False, "")
                         Application.Exit()

@@ -87,7 +87,7 @@ Partial Public Class frmLA
                 timArr(i).str = ""
                 ' Returns the value stored as sc for entry i and fills s with its label text.
                 myReturn = myLA.getParams(1, 1, i, s, 100)
-                If myReturn <= 0 Then
+                If myReturn <= 0 Or (myReturn >= 2610 And myReturn <= 2613) Then
                     myReturn = 573
                     ErrHandler(myReturn, myFunct, False, "")
                     Application.Exit()
@@ -385,7 +385,7 @@ Partial Public Class frmLA
                     myNewLen = myLen
                     myBegin = myBegin - LA.tMin
 
-                ElseIf (myBegin + myLen) > LA.tMax And myBegin < LA.tMax Then 'ende nach fenster und start vor fensterende
+                ElseIf (myBegin + myLen) >= LA.tMax And myBegin < LA.tMax Then 'ende nach fenster und start vor fensterende
                     myNewLen = LA.tMax - myBegin
                     myBegin = myBegin - LA.tMin
 
@@ -401,7 +401,7 @@ Partial Public Class frmLA
                     myNewLen = myLen
                     myBegin = myBegin - LA.tMin
 
-                ElseIf (myBegin + myLen) > LA.tMax And myBegin < LA.tMax Then 'ende nach fenster und start vor fensterende
+                ElseIf (myBegin + myLen) >= LA.tMax And myBegin < LA.tMax Then 'ende nach fenster und start vor fensterende
                     myNewLen = LA.tMax - myBegin
                     myBegin = myBegin - LA.tMin
 

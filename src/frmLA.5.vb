@@ -221,7 +221,7 @@ Partial Public Class frmLA
                 ElseIf lngStart >= LA.tMin And lngStart + len < LA.tMax Then    'vollständig ausgegeben
                     lngTime = len
                     lngStart = lngStart - LA.tMin
-                ElseIf lngStart + len > LA.tMax Then    'nur angegangen
+                ElseIf lngStart + len >= LA.tMax Then    'nur angegangen
                     lngTime = LA.tMax - lngStart
                     lngStart = lngStart - LA.tMin
                 End If

@@ -282,7 +282,7 @@ Partial Public Class frmLA
                             ' This call returns the rate's scale value and fills paramInfo with
                             ' its name, ended by a NUL character.
                             Err_No = myLA.getParams(0, 1, i, paramInfo, 100)   'Device/Parameter infos
-                            If (Err_No <= 0) Then
+                            If (Err_No <= 0) Or (Err_No >= 2610 And Err_No <= 2613) Then
                                 Err_No = 573 ' "PROGRAMMIERFEHLER"
                                 Call ErrHandler(Err_No, errmsg, False, "")
                                 Application.Exit()

@@ -45,10 +45,11 @@ Partial Module ModLA
 
         ' zuerst alles initialisieren
         For i = 0 To maxChannels    ' eigentlich maxChannelsDefault, zu wenig
-            ' Only cval1 and cval2 are reset. Entries in lines, trigger1, trigger2, assignment and
-            ' selInterpreter for ids absent from the file keep their previous values.
+            ' cval1, cval2, assignment and selInterpreter are reset; entries in lines, trigger1 and
+            ' trigger2 for ids absent from the file keep their previous values.
             cval1(i) = ""
             cval2(i) = ""
+            resetSelection(i)
         Next
 
 

@@ -32,9 +32,16 @@ Public Class FileTests
         SaveAs(Path.Combine(Dir, "b.la"))
         Assert.NotEqual(a, b)
         Assert.NotEqual(aSettings, bSettings)
+        ' An interpreter chosen for a line that has none in the file is not kept.
+        Program.Run(Sub()
+                        ModLA.selInterpreter(30).selName = "UART"
+                        ModLA.selInterpreter(30).selNo = 2
+                        ModLA.selInterpreter(30).selIndex = 1
+                    End Sub)
         Open(Path.Combine(Dir, "a.la"))
         Assert.Equal(a, Program.Buffer())
         Assert.Equal(aSettings, Settings())
+        Assert.Equal({0, -1}, Program.Run(Function() {ModLA.selInterpreter(30).selNo, ModLA.selInterpreter(30).selIndex}))
         Open(Path.Combine(Dir, "b.la"))
         Assert.Equal(b, Program.Buffer())
         Assert.Equal(bSettings, Settings())

@@ -112,7 +112,7 @@ Public Class InterpreterTests
     Public Sub ListTab_ShowsTheDecodedValuesOfTheView()
         ReadInterpreters()
         Program.Run(Sub()
-                        Program.Window.tsbTime.SelectedIndex = 3
+                        Program.Window.tsbTime.SelectedIndex = 4     ' 500 kHz: a character is shorter than the view
                         SetInterpreter(21, 2, {9, 0, 0}, {0, 0, 0}, {"", "9600", ""})
                     End Sub)
         Program.Capture(Function() Program.Window.tsbTriggerIgnore)
@@ -129,8 +129,19 @@ Public Class InterpreterTests
                             For Each r In shown
                                 Assert.Equal(r.ipValue, rows(CInt(r.nStart - Dev.tMin)).Cells(22).Value)
                             Next
+                            ' A record that ends at the view's end: in its row, and at an M1 marker on it.
+                            Dim last = shown.Last(Function(r) r.nLength < basics.myScreenLen)
+                            w.TabControl1.SelectedTab = w.TabPage1
+                            w.HScrollBar1.Value = CInt(last.nStart + last.nLength - basics.myScreenLen)
+                            w.TabControl1.SelectedTab = w.TabPage2
+                            Assert.Equal(last.nStart + last.nLength, Dev.tMax)
+                            Assert.Equal(last.ipValue, rows(CInt(last.nStart - Dev.tMin)).Cells(22).Value)
+                            CaptureTests.Mouse(w.pbView, "OnMouseDown", MouseButtons.Left, CInt(last.nStart - Dev.tMin))
+                            Assert.Equal(last.ipValue, w.TableLayoutPanel1.Controls("tbC1_21").Text)
                         Finally
                             w.TabControl1.SelectedTab = w.TabPage1
+                            ModLA.myTrigg1IsActive = False
+                            ModLA.myTrigg1Pos = 0
                             w.HScrollBar1.Value = 0
                             w.tsbTime.SelectedIndex = 0
                         End Try

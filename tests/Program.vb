@@ -45,7 +45,8 @@ Friend Module Program
                         SyncLock Messages
                             Messages.Add(text)
                         End SyncLock
-                        f.Invoke(Sub() f.DialogResult = Answer)
+                        ' Not Invoke: a box that closes before the call runs would leave it waiting forever.
+                        f.BeginInvoke(Sub() f.DialogResult = Answer).AsyncWaitHandle.WaitOne(5000)
                     End If
                 Next
             Catch ex As Exception      ' the collection changed while it was read: look again
