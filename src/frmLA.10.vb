@@ -295,10 +295,12 @@ Partial Public Class frmLA
                             ' Each step runs only after the one before succeeded, so the trigger
                             ' copy at the end needs OpenFile, interpreterData and
                             ' restartInterpreter to succeed.
-                            If myErr = 0 Then myErr = myLA.interpreterData()
-                            If myErr = 0 Then myErr = frmConfigCh.restartInterpreter()
-                            ' A failed interpreter step is reported as the load is (760 already was).
-                            If myErr <> 0 And myErr <> 760 Then ErrHandler(myErr, myErrFunc, False)
+                            If myErr = 0 Then
+                                myErr = myLA.interpreterData()
+                                If myErr = 0 Then myErr = frmConfigCh.restartInterpreter()
+                                ' A failed interpreter step is reported as the load errors above are.
+                                If myErr <> 0 Then ErrHandler(myErr, myErrFunc, False)
+                            End If
 
                             HScrollBar1.Value = oldScrollValue
 

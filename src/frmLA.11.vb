@@ -53,12 +53,14 @@ Partial Public Class frmLA
                                         ErrHandler(erg, retError, False, "")
                                     End If
                                     'import raw data and analog/digi-subsystem
-                                    If erg = 0 Then erg = myLA.interpreterData()
+                                    If erg = 0 Then
+                                        erg = myLA.interpreterData()
 
-                                    'initialize data for digi
-                                    If erg = 0 Then erg = frmConfigCh.restartInterpreter()
-                                    ' A failed interpreter step is reported as the load is (800 already was).
-                                    If erg <> 0 And erg <> 800 Then ErrHandler(erg, retError, False, "")
+                                        'initialize data for digi
+                                        If erg = 0 Then erg = frmConfigCh.restartInterpreter()
+                                        ' A failed interpreter step is reported as the load errors above are.
+                                        If erg <> 0 Then ErrHandler(erg, retError, False, "")
+                                    End If
                                     ' The scroll position is restored before refreshData, which is
                                     ' passed HScrollBar1.Value. A value outside Minimum..Maximum
                                     ' throws and ends up in the Catch below.
