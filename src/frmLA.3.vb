@@ -1,4 +1,0 @@
-Partial Public Class frmLA
-    Inherits System.Windows.Forms.Form
-
-End Class
