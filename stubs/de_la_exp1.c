@@ -2,7 +2,7 @@
  * de_la_exp1.c - a small replacement for the interpreter DLL "de_la_exp1.dll",
  * built as libde_la_exp1.so for running the program under Mono on Linux.
  * Written from the program's callers (class LAexpdll in src/clsUSB.vb, class Interpreter,
- * frmAssignment2.3.vb, frmConfigCh.vb, LA.vb), not from the original DLL.
+ * frmAssignment2.Load.vb, frmConfigCh.vb, LA.vb), not from the original DLL.
  * It decodes two interpreters over the capture buffer of the device stand-in:
  *   1 "BUS parallel"  LSB, MSB (channels), Strobe (channel + none;rising;falling),
  *                     Format (hex;dec;bin)

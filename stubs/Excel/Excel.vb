@@ -1,5 +1,5 @@
 ' Plain stand-in for the Excel interop assembly (Excel is a host program, not to be had here).
-' Only the members that SaveFileEXCEL (src/modLA.2.vb) calls: cells are kept in memory and
+' Only the members that SaveFileEXCEL (src/ModLA.SaveFiles.vb) calls: cells are kept in memory and
 ' SaveAs writes them as text, one row a line, a tab between cells.
 Imports System.Collections.Generic
 Imports System.IO
