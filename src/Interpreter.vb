@@ -35,8 +35,8 @@ Public Class Interpreter
         Try
             Dim iNo As UInt32 = selInterpreter(chNo).selNo
             ' selNo is 1-based while interprArr is 0-based; selNo 3 reads interprArr(2).
-            Dim index As UInt32 = interprArr(selInterpreter(chNo).selNo - 1).cntPar
-            LAexpdll.LA_EXP_setInterpreter(chNo, iNo, index)
+            Dim parCount As UInt32 = interprArr(selInterpreter(chNo).selNo - 1).cntPar
+            LAexpdll.LA_EXP_setInterpreter(chNo, iNo, parCount)
             If result Then
                 ErrHandler(result, Reference, False, "")
                 Return result
@@ -59,9 +59,9 @@ Public Class Interpreter
         End If
         Try
             Dim auswahl As UInt32
-            Dim iArr As interprDescription = interprArr(selInterpreter(chNo).selNo - 1)
-            For j As Integer = 0 To iArr.cntPar - 1
-                If iArr.par(j).type = 4 Then
+            Dim iDescr As interprDescription = interprArr(selInterpreter(chNo).selNo - 1)
+            For j As Integer = 0 To iDescr.cntPar - 1
+                If iDescr.par(j).type = 4 Then
                     auswahl = checkLong(selInterpreter(chNo).selFreitext(j))
                 Else
                     auswahl = selInterpreter(chNo).selTextNo(j)
@@ -285,7 +285,7 @@ DoSleep:
         ' SECTION 1:    Begin
         '-------------------------------------------------------------------------------------
         Dim buffSize As Int32
-        Dim index As Int32 = 0
+        Dim result As Int32 = 0
         Dim Reference As String
         Dim cx2 As Int32 = 0
         Dim cha As Int32
@@ -301,12 +301,12 @@ DoSleep:
             OutputDebugString("PC | LA | getInterpreterData: buffHandle = " & buffHandle.ToString)
             ' Mode 0 asks the driver only for the number of decoded records, which becomes cx and
             ' sizes the mode 1 buffer below.
-            index = LAexpdll.la_exp_get_data(0, buffSize, buffHandle, tMin, tMax)
+            result = LAexpdll.la_exp_get_data(0, buffSize, buffHandle, tMin, tMax)
             OutputDebugString("|PC| Interpreter |getInterpreterData | buffsize=" & buffSize.ToString)
-            buffSize = index
+            buffSize = result
             cx = buffSize
         Catch ex As Exception
-            index = ErrBase + 231
+            result = ErrBase + 231
             MsgBox("Fehler: " & Reference & ex.GetType.Name & " / " & ex.Message)
         End Try
         '-------------------------------------------------------------------------------------
@@ -320,10 +320,10 @@ DoSleep:
         pData = Marshal.AllocHGlobal(buffSize)
         Try
             ' Mode 1 fills pData with cx records of 45 bytes for the same tMin to tMax range.
-            index = LAexpdll.la_exp_get_data(1, cx, pData, tMin, tMax)
-            OutputDebugString("|PC| Interpreter |getInterpreterData | result=" & index.ToString)
+            result = LAexpdll.la_exp_get_data(1, cx, pData, tMin, tMax)
+            OutputDebugString("|PC| Interpreter |getInterpreterData | result=" & result.ToString)
         Catch ex As Exception
-            index = ErrBase + 231
+            result = ErrBase + 231
             MsgBox("Fehler: " & Reference & ex.GetType.Name & " / " & ex.Message)
         End Try
 
@@ -334,7 +334,7 @@ DoSleep:
         Try
             Marshal.Copy(pData, buff, 0, buffSize)
         Catch ex As Exception
-            index = ErrBase + 231
+            result = ErrBase + 231
             MsgBox("Fehler: " & Reference & ex.GetType.Name & " / " & ex.Message)
         End Try
         '-------------------------------------------------------------------------------------
@@ -377,7 +377,7 @@ DoSleep:
                 ipInfo(index1).nLength = BitConverter.ToUInt32(buff, cx2 + 41)
                 index1 = index1 + 1
             Catch ex As Exception
-                index = ErrBase + 231
+                result = ErrBase + 231
                 MsgBox("Fehler: " & Reference & ex.GetType.Name & " / " & ex.Message)
             End Try
         Next
@@ -385,7 +385,7 @@ DoSleep:
         Marshal.FreeHGlobal(pData)
         OutputDebugString("|PC| Interpreter | getInterpreterData: ENDE tMin =" & tMin.ToString & " tMax=" & tMax.ToString)
         ' The returned value is the last driver result, or ErrBase + 231 if any step above threw.
-        getInterpreterData = index
+        getInterpreterData = result
 
     End Function
 

@@ -31,8 +31,8 @@ Partial Module ModLA
 
     Friend Function setHWInfo(ByVal hwi As LAdll.LA_HWInfo) As Integer
         Dim retval As Integer = 0
-        Dim fn As String
-        fn = "modLA: setHWInfo"
+        Dim atitle As String
+        atitle = "modLA: setHWInfo"
 
         ' The driver's result is logged and returned unchanged.
         retval = LAdll.LA_SetHWInfo(hwi)

@@ -7,21 +7,21 @@ Partial Module ModLA
     ''' Loads a saved setup from an XSD schema and an XML data file into conf, hwi, the module state
     ''' and frmLA. Returns 0 on success, 151 if reading the files or any table row failed, 156 if
     ''' setting the trigger images failed and 154 if filling the compare boxes failed. 156 and 154
-    ''' can only happen when r was still 0, and 154 replaces 156 when both occur.
+    ''' can only happen when errNo was still 0, and 154 replaces 156 when both occur.
     ''' </summary>
     Friend Function OpenCurrentConfigDS(ByVal fnXsd As String, ByVal fnXml As String, ByRef conf As LAdll.LA_Configuration, ByRef hwi As LAdll.LA_HWInfo, ByRef scrollValue As Long) As Integer
         ' Both files are opened before anything else. An exception from opening them is not caught
         ' in this function, so no state has been changed at that point.
-        Dim sr As New IO.FileStream(fnXsd, IO.FileMode.Open, IO.FileAccess.Read)
-        Dim sr1 As New IO.FileStream(fnXml, IO.FileMode.Open, IO.FileAccess.Read)
+        Dim fsXsd As New IO.FileStream(fnXsd, IO.FileMode.Open, IO.FileAccess.Read)
+        Dim fsXml As New IO.FileStream(fnXml, IO.FileMode.Open, IO.FileAccess.Read)
         Dim myName As String = "modLA:OpenConfigDS "
         Dim MystrEntry As String = ""
         Dim dr As DataRow
-        Dim r, i, j, n As Integer
-        Dim myVersion As String
+        Dim errNo, i, j, devNo As Integer
+        Dim ver As String
         Dim myLargeChange As Long
-        Dim dummyBool1 As Boolean
-        Dim dummyBool2 As Boolean
+        Dim isBus As Boolean
+        Dim gefBus As Boolean
 
         ' Channels without a row in dtCVal1 or dtCVal2 end up with empty compare values, and
         ' those without a row in dtAssignment or dtselInterpreter with the values of the start.
@@ -45,23 +45,23 @@ Partial Module ModLA
         Try
             ' The schema has to be read before the data so the columns exist with their types when
             ' ReadXml fills them. A read error sets 151, but the tables are still processed.
-            dsConfig.ReadXmlSchema(sr)
-            sr.Close()
-            dsConfig.ReadXml(sr1)
-            sr1.Close()
+            dsConfig.ReadXmlSchema(fsXsd)
+            fsXsd.Close()
+            dsConfig.ReadXml(fsXml)
+            fsXml.Close()
         Catch ex As Exception
-            r = 151
+            errNo = 151
             MsgBox("Fehler: " & myName & ex.GetType().Name & " / " & ex.Message)
-            sr.Close()
-            sr1.Close()
+            fsXsd.Close()
+            fsXml.Close()
         End Try
 
         dtConfig = dsConfig.Tables("dtConfig")
         For Each dr In dtConfig.Rows
             If Not dr("version") Is DBNull.Value Then
-                myVersion = dr("Version")
+                ver = dr("Version")
             Else
-                myVersion = ""
+                ver = ""
             End If
         Next
 
@@ -70,7 +70,7 @@ Partial Module ModLA
         For Each dr In dtConfig.Rows
             Try
                 frmLA.tsbDevice.SelectedIndex = dr("deviceId")
-                n = frmLA.tsbDevice.SelectedIndex
+                devNo = frmLA.tsbDevice.SelectedIndex
                 myZoom = dr("zoomstate")
                 If myZoom > 128 Then myZoom = 128
                 ' Allowed zoom values are the powers of two from 2^-9 (0.001953125) to 2^7 (128).
@@ -99,7 +99,7 @@ Partial Module ModLA
                     If myZoom < 0.0078125 And myZoom > 0.00390625 Then myZoom = 0.00390625
                     If myZoom < 0.00390625 And myZoom > 0.001953125 Then myZoom = 0.001953125
                     If myZoom < 0.001953125 Then myZoom = 0.001953125
-                    ' Reports 158 after the zoom was rounded; r is not changed, so loading goes
+                    ' Reports 158 after the zoom was rounded; errNo is not changed, so loading goes
                     ' on.
                     ErrHandler(158, myName, False, "")
                 End If
@@ -216,7 +216,7 @@ Partial Module ModLA
                     anzInterpreter = 0
                 End If
             Catch ex As Exception
-                r = 151
+                errNo = 151
                 MsgBox("Fehler dtConfig: " & myName & ex.GetType().Name & " / " & ex.Message)
             End Try
         Next
@@ -233,13 +233,13 @@ Partial Module ModLA
                     conf.triggArr(i) = 0
                 End If
             Catch ex As Exception
-                r = 151
+                errNo = 151
                 MsgBox("Fehler dtTriggArr: " & myName & ex.GetType().Name & " / " & ex.Message)
             End Try
         Next
 
         dtLines = dsConfig.Tables("dtLines")
-        dummyBool1 = False
+        isBus = False
         For Each dr In dtLines.Rows
             Try
                 i = dr("id")
@@ -259,7 +259,7 @@ Partial Module ModLA
                     ' Marks that at least one line is a multi line; checked after the interpreter
                     ' table is read.
                     If lines(i).multi Then
-                        dummyBool1 = True
+                        isBus = True
                     End If
                     If Not dr("signal") Is DBNull.Value Then
                         ' For a multi line the stored signal is ignored and the line's own index
@@ -301,7 +301,7 @@ Partial Module ModLA
                     End If
                 End If
             Catch ex As Exception
-                r = 151
+                errNo = 151
                 MsgBox("Fehler dtLines: " & myName & ex.GetType().Name & " / " & ex.Message)
             End Try
         Next
@@ -313,7 +313,7 @@ Partial Module ModLA
                 i = dr("id")
                 If i <= noOfChannelsDefault Then
                     ' Expects columns S0 to S{maxChannelsDefault}. A missing column raises an
-                    ' exception, so the rest of that row is not assigned and r becomes 151.
+                    ' exception, so the rest of that row is not assigned and errNo becomes 151.
                     For j = 0 To maxChannelsDefault
                         MystrEntry = "S" & j.ToString
                         If Not dr(MystrEntry) Is DBNull.Value Then
@@ -324,13 +324,13 @@ Partial Module ModLA
                     Next
                 End If
             Catch ex As Exception
-                r = 151
+                errNo = 151
                 MsgBox("Fehler dtAssignment: " & myName & ex.GetType().Name & " / " & ex.Message)
             End Try
         Next
 
         dtselInterpreter = dsConfig.Tables("dtselInterpreter")
-        dummyBool2 = False
+        gefBus = False
         For Each dr In dtselInterpreter.Rows
             Try
                 i = dr("id")
@@ -341,9 +341,9 @@ Partial Module ModLA
                         selInterpreter(i).selName = ""
                     End If
                     ' Marks that at least one interpreter for a bus was selected; used together
-                    ' with dummyBool1 below.
+                    ' with isBus below.
                     If selInterpreter(i).selName.Contains("BUS") Then
-                        dummyBool2 = True
+                        gefBus = True
                     End If
                     If Not dr("selNo") Is DBNull.Value Then
                         selInterpreter(i).selNo = dr("selNo")
@@ -392,13 +392,13 @@ Partial Module ModLA
                     Next
                 End If
             Catch ex As Exception
-                r = 151
+                errNo = 151
                 MsgBox("Fehler dtselInterpreter: " & myName & ex.GetType().Name & " / " & ex.Message)
             End Try
         Next
         ' Warns when the file has multi lines but no interpreter whose name contains "BUS"
         ' (case-sensitive).
-        If dummyBool1 And Not dummyBool2 Then
+        If isBus And Not gefBus Then
             MsgBox("Warnung: Bus-Daten in der Datei sind nicht aktuell. Bitte den Bus-Interpreter in der Kanalzuweisung auswählen.")
         End If
         dtCVal1 = dsConfig.Tables("dtCVal1")
@@ -414,7 +414,7 @@ Partial Module ModLA
                     End If
                 End If
             Catch ex As Exception
-                r = 151
+                errNo = 151
                 MsgBox("Fehler dtCVal1: " & myName & ex.GetType().Name & " / " & ex.Message)
             End Try
         Next
@@ -429,15 +429,15 @@ Partial Module ModLA
                     End If
                 End If
             Catch ex As Exception
-                r = 151
+                errNo = 151
                 MsgBox("Fehler dtCVal2: " & myName & ex.GetType().Name & " / " & ex.Message)
             End Try
         Next
 
         ' The form is only updated when every file read and table row succeeded. tsbDevice,
         ' tsbTime and VScrollBar1.Value have already been changed inside the dtConfig loop, so
-        ' they keep the loaded values even when r is nonzero.
-        If r = 0 Then
+        ' they keep the loaded values even when errNo is nonzero.
+        If errNo = 0 Then
             frmLA.txtZoom.Text = myZoom.ToString
             ' If the saved scroll position is past samples_max, the scroll bar maximum is raised
             ' to that position after the warning so the value the caller received still fits.
@@ -557,7 +557,7 @@ Partial Module ModLA
                     Next
                 Next
             Catch ex As Exception
-                r = 156
+                errNo = 156
                 MsgBox("Fehler: " & myName & ex.GetType().Name & " / " & ex.Message)
             End Try
 
@@ -677,13 +677,13 @@ Partial Module ModLA
                     End Select
                 Next
             Catch ex As Exception
-                r = 154
+                errNo = 154
                 MsgBox("Fehler: " & myName & ex.GetType().Name & " / " & ex.Message)
             End Try
         End If
 
         ' 0 means every step succeeded; otherwise this is the last error code set above.
-        OpenCurrentConfigDS = r
+        OpenCurrentConfigDS = errNo
     End Function
 
     ''' <summary>Gives channel i the assignment and interpreter selection of the start.</summary>

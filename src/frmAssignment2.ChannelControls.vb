@@ -19,7 +19,7 @@ Partial Public Class frmAssignment2
         Dim myCombobox As ComboBox
         Dim myName As String
         Dim myPar As Integer
-        Dim bVal As Boolean
+        Dim wasSpecial As Boolean
 
         myCheckbox = CType(sender, CheckBox)
 
@@ -28,12 +28,12 @@ Partial Public Class frmAssignment2
         myKanalNo = CInt(myCheckbox.Name.Substring(3))
         ' The old flag is read before it is overwritten, so configChanged is raised only when the
         ' special state actually flips.
-        bVal = ModLA.lines(myKanalNo).special
+        wasSpecial = ModLA.lines(myKanalNo).special
 
         ' CheckState converts to Boolean, so Indeterminate (2) counts as checked, like Checked
         ' (1). Only Unchecked (0) takes the Else branch.
         If myCheckbox.CheckState Then ' checked
-            If Not bVal Then
+            If Not wasSpecial Then
                 basics.configChanged = True
             End If
             Try
@@ -108,7 +108,7 @@ Partial Public Class frmAssignment2
                 End If
             End If
         Else ' unchecked
-            If bVal Then
+            If wasSpecial Then
                 basics.configChanged = True
             End If
             Try

@@ -41,7 +41,7 @@ Partial Public Class frmAssignment2
             kleinerLogi = False
         End If
 
-        Dim str0 As String = ""
+        Dim nameBuffer As String = ""
 
         ' ----------------------------
         ' Bezugsquelle:
@@ -70,7 +70,7 @@ Partial Public Class frmAssignment2
 
             ' Station number 0 with buffer length 0 returns only the number of interpreters. Names
             ' are then fetched one by one with station numbers 1 to anzInterpreter.
-            anzInterpreter = myInterpreter.getInterpreterNames(0, str0, 0)
+            anzInterpreter = myInterpreter.getInterpreterNames(0, nameBuffer, 0)
 
             If anzInterpreter = 0 Then
                 err = 571 ' "Interpreters not initialised"
@@ -90,7 +90,7 @@ Partial Public Class frmAssignment2
 
                     ' Interpreter :
                     ' name/stationNo.
-                    err = myInterpreter.getInterpreterNames(CUInt(row), str0, 100)
+                    err = myInterpreter.getInterpreterNames(CUInt(row), nameBuffer, 100)
 
                     If Not IsNumeric(err) Then
                         err = 573 '"wrong return from function"
@@ -98,12 +98,12 @@ Partial Public Class frmAssignment2
                         Application.Exit()
                     End If
 
-                    ' The library fills str0 up to a Chr(0) terminator, and only the text before
+                    ' The library fills nameBuffer up to a Chr(0) terminator, and only the text before
                     ' it is the name. A missing terminator (-1) or an empty name (0) both count as
                     ' error 574.
-                    len = str0.IndexOf(Chr(0))
+                    len = nameBuffer.IndexOf(Chr(0))
                     If len >= 1 Then
-                        interprArr(row - 1).name = str0.Substring(0, len)
+                        interprArr(row - 1).name = nameBuffer.Substring(0, len)
                     Else
                         err = 574 '"wrong return of configuration"
                         ErrHandler(err, THISSUB, False, "")
@@ -120,7 +120,7 @@ Partial Public Class frmAssignment2
 
                 ' Parameter number 0 asks only for the count of parameters. With a zero count there
                 ' is nothing to read for this interpreter, and the next one follows.
-                pos = myInterpreter.getInterpreterConfiguration(CUInt(row + 1), 0, str0, 0, sel, 0)
+                pos = myInterpreter.getInterpreterConfiguration(CUInt(row + 1), 0, nameBuffer, 0, sel, 0)
                 '' get count of parameters
                 interprArr(row).cntPar = pos
                 If pos = 0 Then
@@ -143,7 +143,7 @@ Partial Public Class frmAssignment2
                         iStart = 0
                         iUpperbound = 0
 
-                        str0 = ""
+                        nameBuffer = ""
                         sel = "" ' Down/UpLink/DownUp; Baud;Bits;Stopbit; usw.....
                         '' get type:
                         '' in: StationNo.; ParameterID
@@ -152,8 +152,8 @@ Partial Public Class frmAssignment2
                         '' type = 2 --> combobox
                         interprArr(row).par(j).name = ""
                         ' The parameter type is the return value, while the name and the option
-                        ' list come back through str0 and sel, each with a buffer length of 100.
-                        anz = CStr(myInterpreter.getInterpreterConfiguration(CUInt(row + 1), CUInt(j + 1), str0, 100, sel, 100))
+                        ' list come back through nameBuffer and sel, each with a buffer length of 100.
+                        anz = CStr(myInterpreter.getInterpreterConfiguration(CUInt(row + 1), CUInt(j + 1), nameBuffer, 100, sel, 100))
 
                         If Not IsNumeric(anz) Then
                             err = 573 '"wrong return from function"
@@ -177,9 +177,9 @@ Partial Public Class frmAssignment2
                         Select Case CInt(anz)
                             Case 1
                                 ' Name
-                                len = str0.IndexOf(Chr(0))
+                                len = nameBuffer.IndexOf(Chr(0))
                                 If len >= 1 Then
-                                    interprArr(row).par(j).name = str0.Substring(0, len)
+                                    interprArr(row).par(j).name = nameBuffer.Substring(0, len)
                                 Else
                                     err = 574 '"wrong return of configuration"
                                     ErrHandler(err, THISSUB, False, "")
@@ -189,9 +189,9 @@ Partial Public Class frmAssignment2
                             Case 2     ' cbo: den Typ, 
                                 ' Name + selektierten Inhalt
                                 ' Beispiele: "DownUpLink"
-                                len = str0.IndexOf(Chr(0))
+                                len = nameBuffer.IndexOf(Chr(0))
                                 If len >= 1 Then
-                                    interprArr(row).par(j).name = str0.Substring(0, len)
+                                    interprArr(row).par(j).name = nameBuffer.Substring(0, len)
                                 Else
                                     err = 574 '"wrong return of configuration"
                                     ErrHandler(err, THISSUB, False, "")
@@ -210,9 +210,9 @@ Partial Public Class frmAssignment2
                             Case 3
                                 ' Name + selektierten Inhalt
                                 ' boolean, evt. mit Label
-                                len = str0.IndexOf(Chr(0))
+                                len = nameBuffer.IndexOf(Chr(0))
                                 If len >= 1 Then
-                                    interprArr(row).par(j).name = str0.Substring(0, len)
+                                    interprArr(row).par(j).name = nameBuffer.Substring(0, len)
                                 Else
                                     err = 574 '"wrong return of configuration"
                                     ErrHandler(err, THISSUB, False, "")
@@ -230,9 +230,9 @@ Partial Public Class frmAssignment2
                             Case 4
                                 ' Name + selektierten Inhalt
                                 ' Baudrate
-                                len = str0.IndexOf(Chr(0))
+                                len = nameBuffer.IndexOf(Chr(0))
                                 If len >= 1 Then
-                                    interprArr(row).par(j).name = str0.Substring(0, len)
+                                    interprArr(row).par(j).name = nameBuffer.Substring(0, len)
                                     ' Only the exact name "Baudrate" gets the unit added for
                                     ' display.
                                     If interprArr(row).par(j).name = "Baudrate" Then
@@ -358,14 +358,14 @@ Partial Public Class frmAssignment2
                     ' are 0 to 31 and X0..X3 are 32 to 35.
                     If Not kleinerLogi Then
                         cbo.Items.Clear()
-                        For Each str0 In myChannelList
-                            cbo.Items.Add(str0) ' CH0..31,X0..3
+                        For Each nameBuffer In myChannelList
+                            cbo.Items.Add(nameBuffer) ' CH0..31,X0..3
                         Next
                         cbo.SelectedIndex = cboPos
                     Else
                         cbo.Items.Clear()
-                        For Each str0 In myChannelList18
-                            cbo.Items.Add(str0) ' CH0..15,X0..1
+                        For Each nameBuffer In myChannelList18
+                            cbo.Items.Add(nameBuffer) ' CH0..15,X0..1
                         Next
                         ' The short list has 18 entries, so index 16 is X0 and 17 is X1. Every
                         ' control numbered above 16 is shown as X1, for example cboCh20 becomes

@@ -9,7 +9,7 @@ Public Class frmConfigCh
     Private Sub frmConfigCh_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim ctl As Control
         Dim channelCombo As ComboBox
-        Dim ipNo As Integer
+        Dim ErrCode As Integer
         Dim result As Microsoft.VisualBasic.MsgBoxResult
         Dim nameBox As TextBox
         Dim auswahlname As String
@@ -68,7 +68,7 @@ Public Class frmConfigCh
             ' stays open.
             result = MsgBox(My.Resources.LAStrings.strQuestSave, vbYesNoCancel, My.Resources.LAStrings.strQuestion)
             If result = vbYes Then
-                ipNo = saveInterpr()
+                ErrCode = saveInterpr()
             Else
                 If result = vbNo Then
                     'don't save!

@@ -20,11 +20,11 @@ Partial Public Class frmLA
         Dim Err_No As Integer
         Dim errmsg As String
         Dim paramInfo As String
-        Dim port As Integer
+        Dim index0 As Integer
         Dim s1 As String = ""
         Dim s2 As String = ""
         Dim s3 As String = ""
-        Dim num As Integer
+        Dim anzParam As Integer
         Dim ret As Boolean
         Dim Err_Ret As Integer
         Dim initscalefactor As New SizeF(10, 10)
@@ -265,19 +265,19 @@ Partial Public Class frmLA
                 SyncLock myLA
                     ' The first call returns the number of sample rates. Zero and counts above 50
                     ' end the program, so the loop indices stay between 0 and 49.
-                    num = myLA.getParams(0, 0, 0, paramInfo, 0)   'Device/Parameter infos
-                    If (num = 0) Then
+                    anzParam = myLA.getParams(0, 0, 0, paramInfo, 0)   'Device/Parameter infos
+                    If (anzParam = 0) Then
                         Err_No = 571 ' 571 "Timer sind nicht vorhanden: "
                         Call ErrHandler(Err_No, errmsg, False, "")
                         ' Application.Exit only asks the message loop to close and then returns,
                         ' so the rest of this method still runs after each of these exit calls.
                         Application.Exit()
-                    ElseIf (num > 50) Then
+                    ElseIf (anzParam > 50) Then
                         Err_No = 572 ' 572 "PROGRAMMIERFEHLER"
                         Call ErrHandler(Err_No, errmsg, False, "")
                         Application.Exit()
                     Else
-                        For i = 0 To num - 1
+                        For i = 0 To anzParam - 1
                             timArr(i).str = ""
                             ' This call returns the rate's scale value and fills paramInfo with
                             ' its name, ended by a NUL character.
@@ -290,9 +290,9 @@ Partial Public Class frmLA
                             timArr(i).sc = Err_No
                             ' The name is the text before the first NUL. A missing NUL, or one at
                             ' position 0 (an empty name), is error 574.
-                            port = paramInfo.IndexOf(ChrW(0))
-                            If (port >= 1) Then
-                                timArr(i).str = paramInfo.Substring(0, port)
+                            index0 = paramInfo.IndexOf(ChrW(0))
+                            If (index0 >= 1) Then
+                                timArr(i).str = paramInfo.Substring(0, index0)
                             Else
                                 Err_No = 574
                                 Call ErrHandler(Err_No, errmsg, False, "")

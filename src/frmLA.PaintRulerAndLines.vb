@@ -296,7 +296,7 @@ Partial Public Class frmLA
         Dim cControl As Control
         Dim msg As String = "frmLA : paintLineal"
         Dim offset As Integer
-        Dim ch As Font = New Font("Arial", 7)
+        Dim myFont As Font = New Font("Arial", 7)
         Dim i As Integer
         Dim lngTime As Long
         Dim zeitWert As String
@@ -330,7 +330,7 @@ Partial Public Class frmLA
                 lngTime = CLng(LA.tMin + xPos / myZoom - myTriggPos)
                 zeitWert = computeTime(lngTime)
 
-                gr.DrawString(zeitWert, ch, Brushes.White, xPos, yPos + 10)
+                gr.DrawString(zeitWert, myFont, Brushes.White, xPos, yPos + 10)
             Next
 
         Else
@@ -343,7 +343,7 @@ Partial Public Class frmLA
                 zeitWert = computeTime(lngTime)
 
 
-                gr.DrawString(zeitWert, ch, Brushes.Black, xPos, yPos + 10)
+                gr.DrawString(zeitWert, myFont, Brushes.Black, xPos, yPos + 10)
             Next
 
         End If
@@ -440,7 +440,7 @@ Partial Public Class frmLA
         Catch ex As Exception
             MsgBox("Fehler: " & msg & ex.GetType().Name & " / " & ex.Message)
         End Try
-        ch.Dispose()
+        myFont.Dispose()
 
         Try
 

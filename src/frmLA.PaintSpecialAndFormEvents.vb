@@ -11,7 +11,7 @@ Partial Public Class frmLA
 #Region "paintSpecial"
     ''' <summary>
     ''' Draws the decoded values of connected channels flagged special or multi as boxes with text,
-    ''' with the amber pen used as the baseline between values.
+    ''' with baselinePen drawn as the baseline between values.
     ''' </summary>
     Private Sub paintSpecial(ByVal gr As System.Drawing.Graphics)
         Dim specialChannel As Integer
@@ -26,7 +26,7 @@ Partial Public Class frmLA
         Dim curAliasCh As Integer
         Dim linesCtr As Integer
         Dim i As Long
-        Dim j As Integer
+        Dim offset As Integer
         Dim specText As String
         Dim specType As Integer
         Dim curLengthToDraw As Long
@@ -42,12 +42,12 @@ Partial Public Class frmLA
 
         Dim fctName As String = "frmLA: paintSpecial"
 
-        Dim amber As Pen = New Pen(Color.Aqua)
+        Dim baselinePen As Pen = New Pen(Color.Aqua)
 
         frmLAStartTime = Now
 
         ' scroll?
-        j = VScrollBar1.Value
+        offset = VScrollBar1.Value
 
         Try
             accWidth = 0
@@ -58,13 +58,13 @@ Partial Public Class frmLA
                     If i <= noOfChannelsDefault AndAlso (lines(i).special And lines(i).connected) Then
                         ' Row centre in pixels: 30 for the first row, 20 px per row, shifted by
                         ' the scroll value. Example: row 5 with scroll 2 gives y = 90.
-                        yCh = 30 + (i - j) * 20
+                        yCh = 30 + (i - offset) * 20
                         ' Rows whose lower box edge (y + 6) would come within 20 px of the
                         ' scrollbar's bottom, measured from the panel top, are not drawn.
                         If yCh + 6 < HScrollBar1.Top + HScrollBar1.Height - Panel0.Top - 20 Then
                             ' The right end is the capture's last sample in pixels. Example:
                             ' samples_max 4096, tMin 1000, zoom 0.5 gives x 1548.
-                            gr.DrawLine(amber, accWidth, yCh, (LA.myHWInfo.samples_max - LA.tMin) * myZoom, yCh)
+                            gr.DrawLine(baselinePen, accWidth, yCh, (LA.myHWInfo.samples_max - LA.tMin) * myZoom, yCh)
                         End If
                     End If
                 Next
@@ -91,7 +91,7 @@ Partial Public Class frmLA
                             specialChannel = lines(linesCtr).signal
                             curAliasCh = LA.ipInfo(i).ipChannel
                             If curAliasCh <= noOfChannelsDefault AndAlso ((lines(linesCtr).special Or lines(linesCtr).multi) And lines(linesCtr).connected) Then
-                                yCh = 30 + (linesCtr - j) * 20
+                                yCh = 30 + (linesCtr - offset) * 20
                                 If yCh + 6 < HScrollBar1.Top + HScrollBar1.Height - Panel0.Top - 20 Then
                                     If lines(linesCtr).special Or lines(linesCtr).multi Then
                                         curColour = Color.FromArgb(LA.ipInfo(i).ipColor)
@@ -101,8 +101,8 @@ Partial Public Class frmLA
                                     ' new channel: finish the line of the previous one
                                     If linesCtr <> prevAliasCh Then
                                         If prevAliasCh <> -1 Then
-                                            yChLast = 30 + (prevAliasCh - j) * 20
-                                            gr.DrawLine(amber, curStart + curLength, yChLast, (LA.myHWInfo.samples_max - LA.tMin) * myZoom, yChLast)
+                                            yChLast = 30 + (prevAliasCh - offset) * 20
+                                            gr.DrawLine(baselinePen, curStart + curLength, yChLast, (LA.myHWInfo.samples_max - LA.tMin) * myZoom, yChLast)
                                         End If
                                         aliasChLast = "INVALID"
                                         aliasChNext = "INVALID"
@@ -212,7 +212,7 @@ Partial Public Class frmLA
                                     ElseIf aliasChLast <> "INVALID" And aliasCh = "INVALID" Then
                                         If curLength > 0 Then
                                             gr.DrawLine(curPen, curStart, yCh - 6, curStart, yCh + 6)
-                                            gr.DrawLine(amber, curStart, yCh, curStart + curLength, yCh)
+                                            gr.DrawLine(baselinePen, curStart, yCh, curStart + curLength, yCh)
                                         End If
                                     ElseIf aliasChLast <> "INVALID" And aliasCh <> "INVALID" And aliasChLast <> aliasCh Then
                                         If lines(curAliasCh).special Then
@@ -221,7 +221,7 @@ Partial Public Class frmLA
                                                 xEnd = CLng((LA.myHWInfo.samples_max - LA.tMin) * myZoom)
                                             End If
                                             If prevStart + prevLength < xEnd Then
-                                                gr.DrawLine(amber, prevStart + prevLength, yCh, xEnd, yCh)
+                                                gr.DrawLine(baselinePen, prevStart + prevLength, yCh, xEnd, yCh)
                                             End If
                                         End If
                                         If curLength > 0 Then
@@ -240,7 +240,7 @@ Partial Public Class frmLA
 
                                     ' gap to the previous value
                                     If prevStart + prevLength < curStart Then
-                                        gr.DrawLine(amber, prevStart + prevLength, yCh, curStart, yCh)
+                                        gr.DrawLine(baselinePen, prevStart + prevLength, yCh, curStart, yCh)
                                     End If
 
                                     ' last entry: line up to the end
@@ -250,7 +250,7 @@ Partial Public Class frmLA
                                             xEnd = CLng((LA.myHWInfo.samples_max - LA.tMin) * myZoom)
                                         End If
                                         gr.DrawLine(myPen(curAliasCh), xEnd, yCh, (LA.myHWInfo.samples_max - LA.tMin) * myZoom, yCh)
-                                        gr.DrawLine(amber, xEnd, yCh, (LA.myHWInfo.samples_max - LA.tMin) * myZoom, yCh)
+                                        gr.DrawLine(baselinePen, xEnd, yCh, (LA.myHWInfo.samples_max - LA.tMin) * myZoom, yCh)
                                     End If
                                 End If
 
@@ -273,7 +273,7 @@ Partial Public Class frmLA
 
         frmLADurTime = Now.Subtract(frmLAStartTime)
         myFont.Dispose()
-        amber.Dispose()
+        baselinePen.Dispose()
     End Sub
 #End Region
 
@@ -504,7 +504,7 @@ Partial Public Class frmLA
         Dim myDialog As MsgBoxResult
         Dim myError As Integer
         Dim confName As String
-        Dim schemaName As String
+        Dim xmlName As String
 
         ' if file changed: ask to save
         ' but only if meaningful data are available:
@@ -533,9 +533,9 @@ Partial Public Class frmLA
                         ' occurrence, so "run.conf" gives "run.xsd" and "run.xml". Without
                         ' ".conf", LastIndexOf returns -1 and Substring throws.
                         confName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
-                        schemaName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
+                        xmlName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
 
-                        myDialog = SaveConfigDS(confName, schemaName, LA.myLAConf, LA.myHWInfo)
+                        myDialog = SaveConfigDS(confName, xmlName, LA.myLAConf, LA.myHWInfo)
 
                         If myDialog <> 0 Then
                             myError = 561
@@ -573,9 +573,9 @@ Partial Public Class frmLA
 
                                     SyncLock myLA
                                         confName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xsd"
-                                        schemaName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
+                                        xmlName = myConfFileName.Substring(0, myConfFileName.LastIndexOf(".conf")) & ".xml"
 
-                                        myDialog = SaveConfigDS(confName, schemaName, LA.myLAConf, LA.myHWInfo)
+                                        myDialog = SaveConfigDS(confName, xmlName, LA.myLAConf, LA.myHWInfo)
                                         If myDialog <> 0 Then
                                             myError = 563
                                             ErrHandler(myError, fctName, False, "")

@@ -12,9 +12,9 @@ Partial Public Class frmLA
     Friend Sub computeScrollsteps(ByVal scrollbarValue As Double)
         ' Steps are fractions of the visible sample span. With myScreenLen 800 and myZoom 4 the
         ' span is 200, so SmallChange is 50 and LargeChange is 150.
-        Dim myScrollBarMaximum As Double = basics.myScreenLen / ModLA.myZoom
-        Dim mySmallChange As Double = 0.25 * myScrollBarMaximum
-        Dim myLargeChange As Double = 0.75 * myScrollBarMaximum
+        Dim myVisibleSpan As Double = basics.myScreenLen / ModLA.myZoom
+        Dim mySmallChange As Double = 0.25 * myVisibleSpan
+        Dim myLargeChange As Double = 0.75 * myVisibleSpan
         HScrollBar1.SmallChange = mySmallChange
         HScrollBar1.LargeChange = myLargeChange
     End Sub

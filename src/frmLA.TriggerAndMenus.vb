@@ -55,17 +55,17 @@ Partial Public Class frmLA
 
         Dim l_index As Integer = VScrollBar1.Value
         Dim Zahl As String
-        Dim text As String
+        Dim picName As String
         Dim I As Integer
         Dim txtPicSender As System.Windows.Forms.PictureBox
 
         txtPicSender = CType(sender, System.Windows.Forms.PictureBox)
         ' The channel comes from the control's name. "pbTR1_" is six characters, so Substring(6)
         ' turns "pbTR1_35" into "35". Renaming a box breaks the mapping to its channel.
-        text = txtPicSender.Name
+        picName = txtPicSender.Name
 
         'sende channel : wandle channel aus picture-Name
-        Zahl = text.Substring(6)
+        Zahl = picName.Substring(6)
         If Not IsNumeric(Zahl) Then
             's.o. pMe damit verknüpfen, d.h. 601 aufrufen und falls etwas in 601
             'matcht Message ausgeben. Es kann in "Case Else" natürlich
@@ -147,12 +147,12 @@ Partial Public Class frmLA
 
         Dim bild As System.Drawing.Bitmap
         Dim I As Integer
-        Dim text As String
+        Dim picName As String
         Dim Zahl As String
 
-        text = txtPicSender.Name
+        picName = txtPicSender.Name
         'sende channel : wandle channel aus picture-Name
-        Zahl = text.Substring(6)
+        Zahl = picName.Substring(6)
         If Not IsNumeric(Zahl) Then
             'wie oben Behandlung von Fehler
             I = 600
@@ -188,11 +188,11 @@ Partial Public Class frmLA
 
         Dim bild As System.Drawing.Bitmap
         Dim Zahl As String, I As Integer
-        Dim text As String
+        Dim picName As String
 
-        text = txtPicSender.Name
+        picName = txtPicSender.Name
         'sende channel : wandle channel aus picture-Name
-        Zahl = text.Substring(6)
+        Zahl = picName.Substring(6)
         If Not IsNumeric(Zahl) Then
             'wie oben Behandlung von Fehler
             I = 600
@@ -238,17 +238,17 @@ Partial Public Class frmLA
         ' trigger2(13). The sum has to stay a valid index of trigger2.
         Dim l_index As Integer = VScrollBar1.Value
         Dim Zahl As String
-        Dim text As String
+        Dim picName As String
         Dim I As Integer
         Dim txtPicSender As System.Windows.Forms.PictureBox
 
         txtPicSender = CType(sender, System.Windows.Forms.PictureBox)
         ' As in pbTR1_MouseUp, Substring(6) skips the six-character prefix "pbTR2_" and leaves the
         ' box number.
-        text = txtPicSender.Name
+        picName = txtPicSender.Name
 
         'sende channel : wandle channel aus picture-Name
-        Zahl = text.Substring(6)
+        Zahl = picName.Substring(6)
         If Not IsNumeric(Zahl) Then
             'Fehleranalyse und -behandlung in Routine selbst, alternativ hier tun,
             'nötig wäre auch Fehlernummer

@@ -289,11 +289,11 @@ Public Class frmProgress
         Dim myForm As String = "frmLA: BackgroundWorker1_RunWorkerCompleted"
         Dim status As Integer
         Dim inx As Integer
-        Dim diff As Integer
+        Dim errNo As Integer
         Dim buff As String = ""
         Dim sts As String
         Dim rowId As Integer
-        Dim routinename As String
+        Dim suffix As String
 
 
         LA.OutputDebugString("|PC| backgroundworker | LA_Done !")
@@ -308,13 +308,13 @@ Public Class frmProgress
             ' An error reports 2000. Cancellation only sets mode "A" and shows no message.
             If Not (e.Error Is Nothing) Then
                 Me.Hide()
-                diff = 2000
-                ErrHandler(diff, myForm, False, "")
+                errNo = 2000
+                ErrHandler(errNo, myForm, False, "")
 
             ElseIf (e.Cancelled = True) Then
                 Me.Hide()
                 basics.myMode = "A"c
-                diff = 2001
+                errNo = 2001
 
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -359,8 +359,8 @@ Public Class frmProgress
                         ' Only a read that returned 0 goes on to close the device and interpret
                         ' the data.
                         If status <> 0 Then
-                            diff = 2002
-                            ErrHandler(diff, myForm, False, "")
+                            errNo = 2002
+                            ErrHandler(errNo, myForm, False, "")
                         Else
 
                             ' close LA
@@ -386,9 +386,9 @@ Public Class frmProgress
                             For Each ctrl As Control In frmLA.TableLayoutPanel1.Controls
                                 If TypeOf ctrl Is TextBox Then
                                     If ctrl.Name.Substring(0, 5) = "tbC1_" Then
-                                        routinename = ctrl.Name.Substring(5)
-                                        If IsNumeric(routinename) Then
-                                            rowId = CInt(routinename)
+                                        suffix = ctrl.Name.Substring(5)
+                                        If IsNumeric(suffix) Then
+                                            rowId = CInt(suffix)
                                             If rowId <= noOfChannelsDefault - 1 Then ctrl.Text = ""
                                         End If
                                     End If
@@ -398,9 +398,9 @@ Public Class frmProgress
                             For Each ctrl As Control In frmLA.TableLayoutPanel1.Controls
                                 If TypeOf ctrl Is TextBox Then
                                     If ctrl.Name.Substring(0, 5) = "tbC2_" Then
-                                        routinename = ctrl.Name.Substring(5)
-                                        If IsNumeric(routinename) Then
-                                            rowId = CInt(routinename)
+                                        suffix = ctrl.Name.Substring(5)
+                                        If IsNumeric(suffix) Then
+                                            rowId = CInt(suffix)
                                             If rowId <= noOfChannelsDefault - 1 Then ctrl.Text = ""
                                         End If
                                     End If
