@@ -111,7 +111,7 @@ Public Class Interpreter
         End Try
         ' Exactly 32 ANSI bytes are read from the driver pointer, and Trim removes only
         ' surrounding spaces.
-        str = Trim(Marshal.PtrToStringAnsi(pString, 32).ToString)
+        str = Trim(Marshal.PtrToStringAnsi(pString, 32))
 
         getInterpreterVersion = str
         Return getInterpreterVersion

@@ -118,14 +118,13 @@ Partial Module ModLA
         Const atitle As String = "modLA:computeTime "
         Dim msg As String = ""
         computeTime = ""
-        Dim myConfItem As Integer = myConfTime
         Dim myConfFreq As Double
         ' The scale factor is 1/myConfSC when that is set, otherwise timArr(myConfTime).freq. The
         ' result of the multiplication is then read as seconds.
         If myConfSC <> 0.0 Then
             myConfFreq = 1 / myConfSC
         Else
-            myConfFreq = timArr(myConfItem).freq  ' Induziert, da sonst Division durch 0 
+            myConfFreq = timArr(myConfTime).freq  ' Induziert, da sonst Division durch 0 
         End If
         ' Example: myConfSC = 100000000 gives a factor of 1E-8, so 250 samples is 2.5E-6 s, shown
         ' as "2.5000μs".
@@ -154,12 +153,11 @@ Partial Module ModLA
         Const atitle As String = "modLA:computeFreq "
         Dim msg As String = ""
         computeFreq = ""
-        Dim myConfItem As Integer = myConfTime
         Dim myConfFreq As Double
         If myConfSC <> 0.0 Then
             myConfFreq = 1 / myConfSC
         Else
-            myConfFreq = timArr(myConfItem).freq  ' Induziert, da sonst Division durch 0 
+            myConfFreq = timArr(myConfTime).freq  ' Induziert, da sonst Division durch 0 
         End If
         ' Example: a factor of 1E-8 and 250 samples gives 2.5E-6 s, so 400000 Hz, shown as
         ' "400.0KHz".

@@ -114,8 +114,7 @@ Partial Public Class frmAssignment2
             End If ' Stations einsortiert
 
             sel = ""
-            Dim par1 As Char() = New Char(0) {";"c} ' das Trennzeichen
-            Dim separator1 As Char() = par1
+            Dim separator1 As Char() = New Char(0) {";"c} ' das Trennzeichen
             For row = 0 To anzInterpreter - 1 ' StationNo......
 
                 ' Parameter number 0 asks only for the count of parameters. With a zero count there

@@ -629,10 +629,8 @@ Public Class frmConfigCh
     Private Sub txtBox_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtBox9.TextChanged, txtBox8.TextChanged, txtBox7.TextChanged, txtBox6.TextChanged, txtBox5.TextChanged, txtBox4.TextChanged, txtBox3.TextChanged, txtBox2.TextChanged, txtBox1.TextChanged, txtBox0.TextChanged
         Dim box As TextBox = CType(sender, TextBox)
         Dim result As Integer
-        Dim retBool As Boolean
         If box.Text = "" Or box.Text = "-" Then Exit Sub
-        retBool = Integer.TryParse(box.Text, result)
-        If retBool = True Then
+        If Integer.TryParse(box.Text, result) Then
             Try
                 result = Int32.Parse(box.Text, System.Globalization.NumberStyles.Integer)
             Catch ex As Exception

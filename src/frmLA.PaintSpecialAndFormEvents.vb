@@ -183,9 +183,9 @@ Partial Public Class frmLA
                                     ' value text
                                     If aliasCh <> "INVALID" AndAlso curStart + curLengthToDraw < (LA.myHWInfo.samples_max - LA.tMin) * myZoom Then
                                         If myColour = "bl" Then
-                                            gr.DrawString(aliasCh.ToString, myFont, Brushes.White, curStart, yCh - 3)
+                                            gr.DrawString(aliasCh, myFont, Brushes.White, curStart, yCh - 3)
                                         Else
-                                            gr.DrawString(aliasCh.ToString, myFont, Brushes.Black, curStart, yCh - 3)
+                                            gr.DrawString(aliasCh, myFont, Brushes.Black, curStart, yCh - 3)
                                         End If
                                     End If
 
@@ -366,7 +366,7 @@ Partial Public Class frmLA
                     If myTrigg1IsActive = True Then
                         labTrigger1.Left = ((myTrigg1Pos - LA.tMin) * myZoom)
                         ' The marker text is the time between the marker and the trigger at T=0.
-                        labHTrigger1.Text = "M1=" & computeTime(myTrigg1Pos - myTriggPos).ToString
+                        labHTrigger1.Text = "M1=" & computeTime(myTrigg1Pos - myTriggPos)
 
                         ' The marker header label ends at the marker line. It is hidden only once
                         ' it lies wholly left of the panel.
@@ -389,7 +389,7 @@ Partial Public Class frmLA
 
                     If myTrigg2IsActive = True Then
                         labTrigger2.Left = ((myTrigg2Pos - LA.tMin) * myZoom)
-                        labHTrigger2.Text = "M2=" & computeTime(myTrigg2Pos - myTriggPos).ToString
+                        labHTrigger2.Text = "M2=" & computeTime(myTrigg2Pos - myTriggPos)
 
                         labHTrigger2.Left = (myTrigg2Pos - LA.tMin) * myZoom + Panel1.Location.X - labHTrigger2.Width
                         labTrigger2.Visible = True
