@@ -155,8 +155,8 @@ Public Class LA
 
     ''' <summary>
     ''' Builds myLAConf from the form, the clock table and the per-channel trigger letters, then
-    ''' sends it. Returns 210 to 214 if building the trigger words failed, 216 if the send threw,
-    ''' otherwise the mapped DLL code.
+    ''' sends it, also when building the trigger words failed (codes 210 to 214, which the send's
+    ''' result replaces). Returns 216 if the send threw, otherwise the mapped DLL code.
     ''' </summary>
     Friend Function configure() As Integer
         If Not FTDIok Then Exit Function
@@ -1392,7 +1392,7 @@ Public Class LA
         Dim i As Integer
         Dim msg As String = "LA: refreshDevices"
         Dim ok As Boolean
-        Dim myDev(20) As devices
+        Dim myDev(maxDev) As devices
         OutputDebugString("refreshDevices...")
         ok = True
 
@@ -1431,7 +1431,7 @@ Public Class LA
         inCheck = True
 
         ' backup of current structure
-        For i = 0 To 20
+        For i = 0 To maxDev
             ' Copies slots 0 to 20 before the query so that changed device values can be detected.
             myDev(i) = devArr(i)
         Next i
@@ -1442,7 +1442,7 @@ Public Class LA
         SyncLock Me
             ' Count query: count 0 with cb 0 returns the number of devices.
             anzDev = getDevices(0, s, 0)
-            For i = 1 To Math.Min(anzDev, 20)
+            For i = 1 To Math.Min(anzDev, maxDev)
                 ' nur USB-Geräte abfragen 
                 res = getDevices(i, s, 100)
                 OutputDebugString("tsbRefreshDevice :  anzDev = " & anzDev.ToString)
@@ -1485,7 +1485,7 @@ Public Class LA
 
                 res = 1571
                 ErrHandler(res, msg, True, "")
-            ElseIf anzDev > 20 Then
+            ElseIf anzDev > maxDev Then
                 ' devArr has slots 1 to 20 for devices.
                 res = 1572
                 ErrHandler(res, msg, True, "")
@@ -1515,7 +1515,7 @@ Public Class LA
             s = ""
             frmLA.tsbTime.SelectedIndex = -1
             frmLA.tsbTime.Items.Clear()
-            For i = 0 To 50
+            For i = 0 To maxTimes
                 timArr(i).freq = 0
                 timArr(i).sc = 0
                 timArr(i).str = ""
@@ -1529,7 +1529,7 @@ Public Class LA
                     res = 571
                     ErrHandler(res, msg, False, "")
                     Application.Exit()
-                ElseIf anzParam > 50 Then
+                ElseIf anzParam > maxTimes Then
                     res = 572
                     ErrHandler(res, msg, False, "")
                     Application.Exit()
@@ -1575,7 +1575,7 @@ Public Class LA
             frmLA.tsbTime.SelectedIndex = -1
             frmLA.tsbTime.Items.Clear()
 
-            For i = 0 To 50
+            For i = 0 To maxTimes
                 timArr(i).freq = 0
                 timArr(i).sc = 0
                 timArr(i).str = ""
@@ -1588,7 +1588,7 @@ Public Class LA
                     res = 571
                     ErrHandler(res, msg, False, "")
                     Application.Exit()
-                ElseIf anzParam > 50 Then
+                ElseIf anzParam > maxTimes Then
                     res = 572
                     ErrHandler(res, msg, False, "")
                     Application.Exit()

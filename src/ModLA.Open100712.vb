@@ -118,8 +118,8 @@ Partial Module ModLA
                 myZoom = dr("zoomstate")
                 ' Values above 128 are clamped here before the power-of-two test, so they never
                 ' raise error 158.
-                If myZoom > 128 Then
-                    myZoom = 128
+                If myZoom > maxZoomState Then
+                    myZoom = maxZoomState
                 End If
                 If Not (myZoom = 1 Or myZoom = 2 Or myZoom = 4 Or myZoom = 8 Or myZoom = 16 Or myZoom = 32 Or myZoom = 64 Or myZoom = 128 Or _
             myZoom = 0.5 Or myZoom = 0.25 Or myZoom = 0.125 Or myZoom = 0.0625 Or myZoom = 0.03125 Or myZoom = 0.015625 Or myZoom = 0.0078125 Or _
@@ -127,7 +127,7 @@ Partial Module ModLA
                     ' This snaps to the next lower power of two between 2^-9 and 2^7. For example,
                     ' 5 becomes 4, 0.3 becomes 0.25, and 0, negative or tiny values become
                     ' 0.001953125. Any snapped value is reported through ErrHandler 158.
-                    If myZoom > 128 Then myZoom = 128
+                    If myZoom > maxZoomState Then myZoom = maxZoomState
                     If myZoom < 128 And myZoom > 64 Then myZoom = 64
                     If myZoom < 64 And myZoom > 32 Then myZoom = 32
                     If myZoom < 32 And myZoom > 16 Then myZoom = 16

@@ -72,7 +72,7 @@ Partial Module ModLA
                 frmLA.tsbDevice.SelectedIndex = dr("deviceId")
                 devNo = frmLA.tsbDevice.SelectedIndex
                 myZoom = dr("zoomstate")
-                If myZoom > 128 Then myZoom = 128
+                If myZoom > maxZoomState Then myZoom = maxZoomState
                 ' Allowed zoom values are the powers of two from 2^-9 (0.001953125) to 2^7 (128).
                 ' Any other value is rounded down to the next lower allowed step, and values below
                 ' 2^-9, including zero and negatives, are raised to 2^-9. For example, 100 becomes
@@ -81,7 +81,7 @@ Partial Module ModLA
                 If Not (myZoom = 1.0 Or myZoom = 2 Or myZoom = 4 Or myZoom = 8 Or myZoom = 16 Or myZoom = 32 Or myZoom = 64 Or myZoom = 128 Or _
                             myZoom = 0.5 Or myZoom = 0.25 Or myZoom = 0.125 Or myZoom = 0.0625 Or myZoom = 0.03125 Or myZoom = 0.015625 Or _
                             myZoom = 0.0078125 Or myZoom = 0.00390625 Or myZoom = 0.001953125) Then
-                    If myZoom > 128 Then myZoom = 128
+                    If myZoom > maxZoomState Then myZoom = maxZoomState
                     If myZoom < 128 And myZoom > 64 Then myZoom = 64
                     If myZoom < 64 And myZoom > 32 Then myZoom = 32
                     If myZoom < 32 And myZoom > 16 Then myZoom = 16

@@ -77,7 +77,7 @@ Partial Public Class frmAssignment2
                 ErrHandler(err, THISSUB, False, "")
                 Application.Exit()
 
-            ElseIf anzInterpreter > 51 Then
+            ElseIf anzInterpreter > maxInterpreters Then
                 err = 572
                 ErrHandler(err, THISSUB, False, "")
                 Application.Exit()
@@ -125,7 +125,7 @@ Partial Public Class frmAssignment2
                 If pos = 0 Then
                     Continue For
                 End If
-                If pos > 10 Then
+                If pos > maxParamsDefault Then
                     err = 572
                     ErrHandler(err, THISSUB, False, "")
                     Exit Sub

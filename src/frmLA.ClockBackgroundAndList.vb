@@ -60,7 +60,7 @@ Partial Public Class frmLA
         tsbTime.Items.Clear()
         ' Clears slots 0 to 50, which covers every index the reload below can fill, since counts
         ' above 50 are rejected.
-        For i = 0 To 50
+        For i = 0 To maxTimes
             timArr(i).freq = 0
             timArr(i).sc = 0
             timArr(i).str = ""
@@ -76,7 +76,7 @@ Partial Public Class frmLA
                 ErrHandler(myReturn, myFunct, False, "")
                 Application.Exit()
                 Return
-            ElseIf myRet > 50 Then
+            ElseIf myRet > maxTimes Then
                 myReturn = 572
                 ErrHandler(myReturn, myFunct, False, "")
                 Application.Exit()

@@ -272,7 +272,7 @@ Partial Public Class frmLA
                         ' Application.Exit only asks the message loop to close and then returns,
                         ' so the rest of this method still runs after each of these exit calls.
                         Application.Exit()
-                    ElseIf (anzParam > 50) Then
+                    ElseIf (anzParam > maxTimes) Then
                         Err_No = 572 ' 572 "PROGRAMMIERFEHLER"
                         Call ErrHandler(Err_No, errmsg, False, "")
                         Application.Exit()

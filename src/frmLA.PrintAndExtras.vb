@@ -613,9 +613,9 @@ Partial Public Class frmLA
             ' entry.
             tsbTime.SelectedIndex = -1
             tsbTime.Items.Clear()
-            ' Entries 0 to 50 are cleared, so timArr must have at least 51 elements; the cap of 50
-            ' at 592 keeps the rate count inside that size.
-            For i = 0 To 50
+            ' Entries 0 to maxTimes are cleared, so timArr must have at least 51 elements; the cap
+            ' of maxTimes below keeps the rate count inside that size.
+            For i = 0 To maxTimes
                 timArr(i).freq = 0
                 timArr(i).sc = 0
                 timArr(i).str = ""
@@ -631,7 +631,7 @@ Partial Public Class frmLA
                     Application.Exit()
                     Exit Sub
                 End If
-                If mR > 50 Then
+                If mR > maxTimes Then
                     result = 572
                     ErrHandler(result, procName, False, "")
                     Application.Exit()

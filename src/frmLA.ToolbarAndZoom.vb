@@ -404,7 +404,7 @@ Partial Public Class frmLA
             miZoomMax.Enabled = False
             'set screen draw length
 
-            If myZoom < 128 Then
+            If myZoom < maxZoomState Then
                 ' Doubling stops at 128: from 64 one more step reaches 128, the same value zoomMax
                 ' sets.
                 Try
@@ -489,8 +489,8 @@ Partial Public Class frmLA
                 myDeltaZoom = myDeltaZoom / 2
             End While
             ' The loop leaves the largest power of two strictly below myScreenLen / samples_max.
-            ' With 1000 px and 64000 samples (0.015625) that gives 0.0078125. If the ratio is 1 or
-            ' more the loop does not run and the zoom stays 1. It uses the screen length from
+            ' With 1000 px and 64000 samples (0.015625) that gives 0.0078125. If the ratio is above
+            ' 1 the loop does not run and the zoom stays 1. It uses the screen length from
             ' before the width is read again below.
             Try
                 If myTrigg1IsActive = True Then
@@ -577,7 +577,7 @@ Partial Public Class frmLA
                 End If
 
                 ' 128 is the same upper bound at which zoomPlus stops.
-                myZoom = 128
+                myZoom = maxZoomState
                 myScreenLen = pbView.Width
                 txtZoom.Text = myZoom.ToString
             Catch ex As Exception
